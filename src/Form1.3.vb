@@ -368,6 +368,8 @@ Partial Public Class Form1
 
         Try
 
+            MyDebugging = New Debugging
+            MyDeviceManagement = New DeviceManagement
             MyHid = New Hid
 
             ' Parks the counter at 1000, past every step number, while setup runs.
