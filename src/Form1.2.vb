@@ -1050,7 +1050,7 @@ Partial Public Class Form1
     End Sub
 
     ' Perform necessary shutdown tasks.
-    Private Sub Form1_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Form1_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
 
         Try
 

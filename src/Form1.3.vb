@@ -983,7 +983,11 @@ Partial Public Class Form1
     End Sub
 
     Private Sub BankSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BankSelect.Click
-
+        Timer1.Enabled = False
+        ComandFlag = 3
+        If Bank_Select = 0 Then ResetFlag = 22 Else ResetFlag = 21
+        CommFlag = 0
+        Timer1.Enabled = True
     End Sub
     Public Sub ChangeBankSelectText()
         Try
