@@ -140,7 +140,7 @@ Partial Public Class Form1
             DataGridView1.Rows(26).Cells(3).Value = Convert.ToString(count)
 
             ' Fail safe delay
-            If Convert.ToDouble(TB_FailSafeDelay.Text) < 15 Then TB_FailSafeDelay.Text = "9"
+            If Convert.ToDouble(TB_FailSafeDelay.Text) < 15 Then TB_FailSafeDelay.Text = "15"
             DataGridView1.Rows(27).Cells(3).Value = TB_FailSafeDelay.Text
 
             ' Simulation cycle time

@@ -76,7 +76,7 @@ Partial Public Class Form1
         End If
 
         If TempCF = 1 Then
-            TB_Temperature.Text = "Temperature = " + Format((1 * TempV + 32), "0") + " F"
+            TB_Temperature.Text = "Temperature = " + Format((1.8 * TempV + 32), "0") + " F"
         Else
             TB_Temperature.Text = "Temperature = " + Format(TempV, "0") + " C"
         End If

@@ -399,12 +399,11 @@ Partial Public Class Form1
 
             L_VolumeUnits.Text = "Flow Units"
             Call FlowUnitsCB()
-            CB_Parshall.Items.Clear()
-            CB_CutThroat.Items.Clear()
             ' Items.Clear resets SelectedIndex to -1, so the old choice is saved first and
             ' restored after the refill. 21 rows (0-20) are added each time, so any index from a
             ' previous fill still fits, and a saved -1 leaves nothing selected.
             G_Parm = CB_Parshall.SelectedIndex
+            CB_Parshall.Items.Clear()
             g_parm2 = 0
             Do While g_parm2 <= 20
                 ' Feet and inches (index 0, 1) list the Parshall size from column 0 in ft; meters
@@ -422,6 +421,7 @@ Partial Public Class Form1
             ' Same save-and-restore as the Parshall list, with 16 rows (0-15). Length and width
             ' come from columns 0 and 1 in ft or columns 6 and 7 in M.
             G_Parm = CB_CutThroat.SelectedIndex
+            CB_CutThroat.Items.Clear()
             g_parm2 = 0
             Do While g_parm2 <= 15
                 If CB_Units.SelectedIndex < 2 Then
