@@ -46,10 +46,10 @@ Public Class RuleTests
             Dim reply(63) As Byte
             reply(3) = 99
             reply(5) = 3
-            reply(6) = 232
+            reply(6) = 239
             reply(61) = 71
             StoreParamD(reply)
-            Assert.Equal({"0", "1000", "1.11"}, {f.DataGridView2.Rows(0).Cells(3).Value, f.DataGridView2.Rows(2).Cells(3).Value, f.DataGridView2.Rows(3).Cells(3).Value})
+            Assert.Equal({"0", "1007", "1.11"}, {f.DataGridView2.Rows(0).Cells(3).Value, f.DataGridView2.Rows(2).Cells(3).Value, f.DataGridView2.Rows(3).Cells(3).Value})
             Assert.Equal({"True", "True"}, {f.DataGridView2.Rows(7).Cells(3).Value, f.DataGridView2.Rows(10).Cells(3).Value})
             Assert.Equal("Bank Select 0,1,2,4,5", f.BankSelect.Text)
 
