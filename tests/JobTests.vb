@@ -34,7 +34,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub LiveReading()
-        Dim f As Form1 = Form()
+        Dim f As Form1 = MainForm()
         Environment.SetEnvironmentVariable("LPU_DISTANCE", "7.5")
         Environment.SetEnvironmentVariable("LPU_TEMPERATURE", "31")
         Try
@@ -58,7 +58,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub Receive()
-        Dim f As Form1 = Form()
+        Dim f As Form1 = MainForm()
         f.DataGridView1.Rows(9).Cells(3).Value = "7"
         f.TB_Pulses.Text = "7"
         f.B_Receive.PerformClick()
@@ -72,7 +72,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub Send()
-        Dim f As Form1 = Form()
+        Dim f As Form1 = MainForm()
         Try
             f.B_Advanced.PerformClick()
             f.TB_Sensitivity.Text = "150"
@@ -99,7 +99,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub Panels()
-        Dim f As Form1 = Form()
+        Dim f As Form1 = MainForm()
         f.CB_OutputFunction.SelectedIndex = 3
         Try
             For Each page In {(f.B_Main, f.Panel_Main), (f.B_SetupBasic, f.P_Basic_Setup), (f.B_SetupApp, f.P_App_Setup),
@@ -122,7 +122,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub ApplicationSetup()
-        Dim f As Form1 = Form()
+        Dim f As Form1 = MainForm()
         Try
             f.B_SetupApp.PerformClick()
             f.CB_OutputFunction.SelectedIndex = 2
@@ -168,7 +168,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub LinearizationTable()
-        Dim f As Form1 = Form()
+        Dim f As Form1 = MainForm()
         Try
             f.B_SetupBasic.PerformClick()
             f.CB_OutputFunction_View.SelectedIndex = 4
@@ -190,7 +190,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub FourToTwentyMilliampSetup()
-        Dim f As Form1 = Form()
+        Dim f As Form1 = MainForm()
         Try
             f.CB_Units.SelectedIndex = 1
             f.B_Setup420.PerformClick()
@@ -223,7 +223,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub VolumeAndFlowDisplay()
-        Dim f As Form1 = Form()
+        Dim f As Form1 = MainForm()
         Try
             f.CB_OutputFunction.SelectedIndex = 2
             f.CB_VolumeTankType.SelectedIndex = 4
@@ -254,7 +254,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub Utilities()
-        Dim f As Form1 = Form()
+        Dim f As Form1 = MainForm()
         Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".txt")
         Try
             f.B_Advanced.PerformClick()
@@ -290,7 +290,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub Totalization()
-        Dim f As Form1 = Form()
+        Dim f As Form1 = MainForm()
         Try
             OpenRawReadings()
             f.DataGridView1.Rows(34).Cells(3).Value = "123.5"
@@ -323,7 +323,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub RawReadings()
-        Dim f As Form1 = Form()
+        Dim f As Form1 = MainForm()
         OpenRawReadings()
         Assert.True(f.P_Raw_Data.Visible)
         f.GetData.PerformClick()
@@ -347,7 +347,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub HiddenTestButtons()
-        Dim f As Form1 = Form()
+        Dim f As Form1 = MainForm()
         Try
             Assert.False(f.B_LowTest.Visible)
             For i As Integer = 1 To 6
@@ -367,7 +367,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub ViewAllWiringInstructionsAndToolTips()
-        Dim f As Form1 = Form()
+        Dim f As Form1 = MainForm()
         f.B_ViewAll.PerformClick()
         Assert.True(f.DGV_Function.Visible)
         Assert.Equal({"Units", "Feet"}, {f.DGV_Function.Rows(0).Cells(0).Value, f.DGV_Function.Rows(0).Cells(1).Value})
@@ -395,7 +395,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub DeviceArrivalAndRemoval()
-        Dim f As Form1 = Form()
+        Dim f As Form1 = MainForm()
         DeviceChange(&H8000, LpuSensor.DevicePath)
         Assert.True(Logged("My device attached."))
         DeviceChange(&H8004, LpuSensor.DevicePath)
@@ -407,7 +407,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub BankSelect()
-        Dim f As Form1 = Form()
+        Dim f As Form1 = MainForm()
         OpenRawReadings()
         Try
             f.BankSelect.PerformClick()
@@ -424,7 +424,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub Shutdown()
-        Dim f As Form1 = Form()
+        Dim f As Form1 = MainForm()
         Dim handle = GetType(Form1).GetField("readHandle", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Dim readHandle = CType(handle.GetValue(f), Microsoft.Win32.SafeHandles.SafeFileHandle)
         f.Close()

@@ -15,7 +15,7 @@ Module Lpu
     ''' The main form. When it is not open it is started as the program starts it, and the ticks
     ''' run until the reads from the sensor that follow a start are done.
     ''' </summary>
-    Function Form() As Form1
+    Function MainForm() As Form1
         Dim f As Form1 = Global.ZenreNex.My.MyProject.Forms.Form1
         If Not f.Visible Then
             CompleteFlag = 0
@@ -60,7 +60,7 @@ Module Lpu
     End Function
 
     Sub Receive()
-        Form().B_Receive.PerformClick()
+        MainForm().B_Receive.PerformClick()
         Settle()
     End Sub
 
@@ -69,7 +69,7 @@ Module Lpu
     ''' values, so that only what the sensor holds can show.
     ''' </summary>
     Function ReadBack(ParamArray rows As Integer()) As Object()
-        Dim f As Form1 = Form()
+        Dim f As Form1 = MainForm()
         For Each row As Integer In rows
             f.DataGridView1.Rows(row).Cells(3).Value = "0"
         Next
@@ -81,7 +81,7 @@ Module Lpu
     ''' Utilities, Sensor Reset, GO: the sensor goes back to its factory parameters.
     ''' </summary>
     Sub FactoryReset()
-        Dim f As Form1 = Form()
+        Dim f As Form1 = MainForm()
         f.B_Utilities.PerformClick()
         f.CB_Reset.SelectedIndex = 1
         f.B_Reset.PerformClick()
@@ -90,7 +90,7 @@ Module Lpu
     End Sub
 
     Sub OpenRawReadings()
-        Dim f As Form1 = Form()
+        Dim f As Form1 = MainForm()
         f.B_Utilities.PerformClick()
         f.B_RawData.PerformClick()
     End Sub
@@ -106,7 +106,7 @@ Module Lpu
     ''' Delivers a WM_DEVICECHANGE message for the device path through the form's WndProc.
     ''' </summary>
     Sub DeviceChange(ByVal wParam As Integer, ByVal path As String)
-        Dim f As Form1 = Form()
+        Dim f As Form1 = MainForm()
         Dim name As IntPtr = Marshal.StringToHGlobalUni(path)
         Try
             Dim m As Message = Message.Create(f.Handle, &H219, New IntPtr(wParam), name)

@@ -41,7 +41,7 @@ Public Class RuleTests
 
     <Fact>
     Public Sub PollDecoding()
-        Dim f As Form1 = Form()
+        Dim f As Form1 = MainForm()
         Try
             Dim reply(63) As Byte
             reply(3) = 99
@@ -66,7 +66,7 @@ Public Class RuleTests
 
     <Fact>
     Public Sub SendLimits()
-        Dim f As Form1 = Form()
+        Dim f As Form1 = MainForm()
         Try
             f.B_Advanced.PerformClick()
             f.TB_Pulses.Text = "20"
