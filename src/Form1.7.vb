@@ -103,110 +103,11 @@ Partial Public Class Form1
             VT = Convert.ToDouble(TB_MaxDistance.Text) - Convert.ToDouble(TB_MinDistance.Text)
             DistVolumeD = DistM
         End If
-        ' Level, span and tank dimensions are put into feet before the tank-shape functions; the
-        ' result goes to the chosen volume unit at the block further down.
-        If CB_OutputFunction.SelectedIndex = 2 Then ' Volume
-            DistM = unittofeet(unit, DistM)
-            DistVolume = unittofeet(unit, DistVolume)
-
-            d0 = unittofeet(unit, TB_Parm4.Text) 'parameter "a" or "bottom dia" in feet
-            d1 = unittofeet(unit, TB_Parm5.Text) 'parameter "H1" or "cone height" in feet
-            d2 = unittofeet(unit, TB_Parm6.Text) 'parameter "D1" or "top dia" in feet
-            d3 = unittofeet(unit, TB_Parm7.Text) 'parameter "H2" in feet
-            d4 = unittofeet(unit, TB_Parm8.Text) 'parameter "D2" in feet
-
-            If CB_VolumeTankType.SelectedIndex = 0 Then                           'pyramidal hopper bottom tank
-                VolFlow = SCTWHB(DistM, d0, d1)
-                ' The same shape evaluated at the full span gives the full-tank value that the bar
-                ' graph uses as 100%.
-                VolFlowTotal = SCTWHB(DistVolume, d0, d1)
-            End If
-            If CB_VolumeTankType.SelectedIndex = 1 Then                           'conical hopper bottom tank
-                VolFlow = SCTWCB(DistM, d0, d1, d2)
-                VolFlowTotal = SCTWCB(DistVolume, d0, d1, d2)
-            End If
-            If CB_VolumeTankType.SelectedIndex = 2 Then                           'rectangular transition tank
-                VolFlow = Srt(DistM, d0, d1, d2, d3, d4)
-                VolFlowTotal = Srt(DistVolume, d0, d1, d2, d3, d4)
-            End If
-            If CB_VolumeTankType.SelectedIndex = 3 Then                           'horizontal cylindrical tank
-                ' hct takes d1 before d0, unlike the other shapes.
-                VolFlow = hct(DistM, d1, d0, d2)
-                VolFlowTotal = hct(DistVolume, d1, d0, d2)
-            End If
-            If CB_VolumeTankType.SelectedIndex = 4 Then                           'spherical
-                VolFlow = st(DistM, d0)
-                VolFlowTotal = st(DistVolume, d0)
-            End If
-
-        End If
-        If CB_OutputFunction.SelectedIndex = 3 Then 'flow
-            ' Only inch and mm settings are scaled, so imperial input ends in feet and metric in
-            ' meters; TB_Parm4, 5 and 7 are passed as text with no scaling.
-            d6 = Convert.ToDouble(TB_Parm6.Text)
-            If CB_Units.SelectedIndex = 1 Then
-                DistM = DistM / 12 'convert from inches to feet
-                DistVolume = DistVolume / 12 'convert from inches to feet
-                d6 = Convert.ToDouble(TB_Parm6.Text) / 12 'convert from inches to feet
-            End If
-            If CB_Units.SelectedIndex = 3 Then
-                DistM = DistM / 1000 'convert from mm to meters
-                DistVolume = DistVolume / 1000 'convert from mm to meters
-                d6 = Convert.ToDouble(TB_Parm6.Text) / 1000 'convert from mm to meters
-            End If
-            ' Each VolFlowTotal is the same equation at full span and becomes the bar graph's full
-            ' scale.
-            If (CB_FlowType.SelectedIndex = 0) Then 'flume
-                If (CB_FlumeType.SelectedIndex = 0) Then
-                    VolFlow = Equation1(DistM, TB_Parm4.Text, TB_Parm5.Text)
-                    VolFlowTotal = Equation1(DistVolume, TB_Parm4.Text, TB_Parm5.Text)
-                End If
-                If (CB_FlumeType.SelectedIndex = 1) Then
-                    VolFlow = Equation5(DistM, TB_Parm4.Text, TB_Parm5.Text, d6, TB_Parm7.Text)
-                    VolFlowTotal = Equation5(DistVolume, TB_Parm4.Text, TB_Parm5.Text, d6, TB_Parm7.Text)
-                End If
-            End If
-            If (CB_FlowType.SelectedIndex = 1) Then  'weir
-                If (CB_WeirType.SelectedIndex = 0) Then
-                    VolFlow = Equation4(DistM, TB_Parm4.Text, TB_Parm5.Text, d6, TB_Parm7.Text)
-                    VolFlowTotal = Equation4(DistVolume, TB_Parm4.Text, TB_Parm5.Text, d6, TB_Parm7.Text)
-                End If
-                If (CB_WeirType.SelectedIndex = 1) Then
-                    VolFlow = Equation6(DistM, TB_Parm4.Text, TB_Parm5.Text, d6)
-                    VolFlowTotal = Equation6(DistVolume, TB_Parm4.Text, TB_Parm5.Text, d6)
-                End If
-                If (CB_WeirType.SelectedIndex = 2) Then
-                    VolFlow = Equation2(DistM, TB_Parm4.Text, TB_Parm5.Text, d6)
-                    VolFlowTotal = Equation2(DistVolume, TB_Parm4.Text, TB_Parm5.Text, d6)
-                End If
-                If (CB_WeirType.SelectedIndex = 3) Then
-                    VolFlow = Equation2(DistM, TB_Parm4.Text, TB_Parm5.Text, d6)
-                    VolFlowTotal = Equation2(DistVolume, TB_Parm4.Text, TB_Parm5.Text, d6)
-                End If
-                If (CB_WeirType.SelectedIndex = 4) Then
-                    VolFlow = Equation1(DistM, TB_Parm4.Text, TB_Parm5.Text)
-                    VolFlowTotal = Equation1(DistVolume, TB_Parm4.Text, TB_Parm5.Text)
-                End If
-            End If
-            If (CB_FlowType.SelectedIndex = 2) Then   'open channel
-                If (CB_Equation.SelectedIndex = 0) Then
-                    VolFlow = Equation1(DistM, TB_Parm4.Text, TB_Parm5.Text)
-                    VolFlowTotal = Equation1(DistVolume, TB_Parm4.Text, TB_Parm5.Text)
-                End If
-                If (CB_Equation.SelectedIndex = 1) Then
-                    VolFlow = Equation2(DistM, TB_Parm4.Text, TB_Parm5.Text, d6)
-                    VolFlowTotal = Equation2(DistVolume, TB_Parm4.Text, TB_Parm5.Text, d6)
-                End If
-                If (CB_Equation.SelectedIndex = 2) Then
-                    VolFlow = Equation3(DistM, TB_Parm4.Text, TB_Parm5.Text, d6, TB_Parm7.Text)
-                    VolFlowTotal = Equation3(DistVolume, TB_Parm4.Text, TB_Parm5.Text, d6, TB_Parm7.Text)
-                End If
-                If (CB_Equation.SelectedIndex = 3) Then
-                    VolFlow = Equation4(DistM, TB_Parm4.Text, TB_Parm5.Text, d6, TB_Parm7.Text)
-                    VolFlowTotal = Equation4(DistVolume, TB_Parm4.Text, TB_Parm5.Text, d6, TB_Parm7.Text)
-                End If
-            End If
-
+        If CB_OutputFunction.SelectedIndex = 2 Or CB_OutputFunction.SelectedIndex = 3 Then
+            VolFlow = LevelVolFlow(DistM)
+            ' The same shape or equation evaluated at the full span gives the full-scale value
+            ' that the bar graph uses as 100%.
+            VolFlowTotal = LevelVolFlow(DistVolume)
         End If
         If CB_OutputFunction.SelectedIndex = 4 Then ' Volume flow
             ' VolumeCalc converts only when the output function is 2, so in this mode it leaves
@@ -317,6 +218,100 @@ Partial Public Class Form1
         If DistVolumeT = "" Then DistVolumeT = "0"
         mACal(DistD, DistV)
     End Sub
+
+    ''' <summary>
+    ''' Puts a level in the chosen units through the tank shape (Volume, giving ft³) or the flume,
+    ''' weir or equation (Flow) set on App.Setup. ShowVolume uses it for the reading and the span,
+    ''' and To on the Calculations panel for the level typed in. DistM and VolFlow here are the
+    ''' function's own, not Module3's.
+    ''' </summary>
+    Function LevelVolFlow(ByVal DistM As Double) As Double
+        Dim d0, d1, d2, d3, d4, d6 As Double
+        Dim VolFlow As Double
+        ' Level and tank dimensions are put into feet before the tank-shape functions; ShowVolume
+        ' takes the result to the chosen volume unit.
+        If CB_OutputFunction.SelectedIndex = 2 Then ' Volume
+            DistM = unittofeet(unit, DistM)
+
+            d0 = unittofeet(unit, TB_Parm4.Text) 'parameter "a" or "bottom dia" in feet
+            d1 = unittofeet(unit, TB_Parm5.Text) 'parameter "H1" or "cone height" in feet
+            d2 = unittofeet(unit, TB_Parm6.Text) 'parameter "D1" or "top dia" in feet
+            d3 = unittofeet(unit, TB_Parm7.Text) 'parameter "H2" in feet
+            d4 = unittofeet(unit, TB_Parm8.Text) 'parameter "D2" in feet
+
+            If CB_VolumeTankType.SelectedIndex = 0 Then                           'pyramidal hopper bottom tank
+                VolFlow = SCTWHB(DistM, d0, d1)
+            End If
+            If CB_VolumeTankType.SelectedIndex = 1 Then                           'conical hopper bottom tank
+                VolFlow = SCTWCB(DistM, d0, d1, d2)
+            End If
+            If CB_VolumeTankType.SelectedIndex = 2 Then                           'rectangular transition tank
+                VolFlow = Srt(DistM, d0, d1, d2, d3, d4)
+            End If
+            If CB_VolumeTankType.SelectedIndex = 3 Then                           'horizontal cylindrical tank
+                ' hct takes d1 before d0, unlike the other shapes.
+                VolFlow = hct(DistM, d1, d0, d2)
+            End If
+            If CB_VolumeTankType.SelectedIndex = 4 Then                           'spherical
+                VolFlow = st(DistM, d0)
+            End If
+
+        End If
+        If CB_OutputFunction.SelectedIndex = 3 Then 'flow
+            ' Only inch and mm settings are scaled, so imperial input ends in feet and metric in
+            ' meters; TB_Parm4, 5 and 7 are passed as text with no scaling.
+            d6 = Convert.ToDouble(TB_Parm6.Text)
+            If CB_Units.SelectedIndex = 1 Then
+                DistM = DistM / 12 'convert from inches to feet
+                d6 = Convert.ToDouble(TB_Parm6.Text) / 12 'convert from inches to feet
+            End If
+            If CB_Units.SelectedIndex = 3 Then
+                DistM = DistM / 1000 'convert from mm to meters
+                d6 = Convert.ToDouble(TB_Parm6.Text) / 1000 'convert from mm to meters
+            End If
+            If (CB_FlowType.SelectedIndex = 0) Then 'flume
+                If (CB_FlumeType.SelectedIndex = 0) Then
+                    VolFlow = Equation1(DistM, TB_Parm4.Text, TB_Parm5.Text)
+                End If
+                If (CB_FlumeType.SelectedIndex = 1) Then
+                    VolFlow = Equation5(DistM, TB_Parm4.Text, TB_Parm5.Text, d6, TB_Parm7.Text)
+                End If
+            End If
+            If (CB_FlowType.SelectedIndex = 1) Then  'weir
+                If (CB_WeirType.SelectedIndex = 0) Then
+                    VolFlow = Equation4(DistM, TB_Parm4.Text, TB_Parm5.Text, d6, TB_Parm7.Text)
+                End If
+                If (CB_WeirType.SelectedIndex = 1) Then
+                    VolFlow = Equation6(DistM, TB_Parm4.Text, TB_Parm5.Text, d6)
+                End If
+                If (CB_WeirType.SelectedIndex = 2) Then
+                    VolFlow = Equation2(DistM, TB_Parm4.Text, TB_Parm5.Text, d6)
+                End If
+                If (CB_WeirType.SelectedIndex = 3) Then
+                    VolFlow = Equation2(DistM, TB_Parm4.Text, TB_Parm5.Text, d6)
+                End If
+                If (CB_WeirType.SelectedIndex = 4) Then
+                    VolFlow = Equation1(DistM, TB_Parm4.Text, TB_Parm5.Text)
+                End If
+            End If
+            If (CB_FlowType.SelectedIndex = 2) Then   'open channel
+                If (CB_Equation.SelectedIndex = 0) Then
+                    VolFlow = Equation1(DistM, TB_Parm4.Text, TB_Parm5.Text)
+                End If
+                If (CB_Equation.SelectedIndex = 1) Then
+                    VolFlow = Equation2(DistM, TB_Parm4.Text, TB_Parm5.Text, d6)
+                End If
+                If (CB_Equation.SelectedIndex = 2) Then
+                    VolFlow = Equation3(DistM, TB_Parm4.Text, TB_Parm5.Text, d6, TB_Parm7.Text)
+                End If
+                If (CB_Equation.SelectedIndex = 3) Then
+                    VolFlow = Equation4(DistM, TB_Parm4.Text, TB_Parm5.Text, d6, TB_Parm7.Text)
+                End If
+            End If
+
+        End If
+        Return VolFlow
+    End Function
 
     ''' <summary>
     ''' Turns VolFlow into a per-second rate, converts it to ft³/s, then fills the per second,
@@ -483,6 +478,19 @@ Partial Public Class Form1
 
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' To: puts the level typed in TB_Calc_Enter, in the chosen units, through the same tank shape
+    ''' or flow equation as the reading and shows the figure as the bar graph shows it.
+    ''' </summary>
+    Private Sub BT_Calc_Convert_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BT_Calc_Convert.Click
+        Dim Figure As Double = VolumeCalc(LevelVolFlow(Val(TB_Calc_Enter.Text)), CB_VolumeUnits.SelectedIndex)
+        If CB_OutputFunction.SelectedIndex = 2 And CB_VolumeUnits.SelectedIndex = 1 Then
+            TB_CALC_VALUE.Text = Format(Figure, "0.000")
+        Else
+            TB_CALC_VALUE.Text = Format(Figure, "0000")
+        End If
     End Sub
 
 

@@ -253,6 +253,46 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub Calculations()
+        Dim f As Form1 = MainForm()
+        Environment.SetEnvironmentVariable("LPU_DISTANCE", "7.5")
+        Try
+            f.B_SetupApp.PerformClick()
+            f.CB_OutputFunction.SelectedIndex = 3
+            f.CB_VolumeUnits.SelectedIndex = 2
+            f.CB_FlowRate.SelectedIndex = 1
+            f.CB_FlowType.SelectedIndex = 0
+            f.CB_FlumeType.SelectedIndex = 0
+            f.CB_Parshall.SelectedIndex = 3
+            f.BT_Populate.PerformClick()
+            Poll()
+            f.B_Main.PerformClick()
+            f.B_Calculations.PerformClick()
+            Assert.True(f.Panel_Calc.Visible)
+            ' 924.592 × 5^1.58 for the 0.5 ft Parshall flume; an empty entry is a level of 0.
+            For Each entry In {(f.DistanceMP.Text, f.LB_VolumeBar.Text), ("5", "11758"), ("", "0000")}
+                f.TB_Calc_Enter.Text = entry.Item1
+                f.BT_Calc_Convert.PerformClick()
+                Assert.Equal(entry.Item2, f.TB_CALC_VALUE.Text)
+            Next
+
+            f.CB_OutputFunction.SelectedIndex = 2
+            f.CB_VolumeTankType.SelectedIndex = 0
+            f.TB_Parm4.Text = "4"
+            f.TB_Parm5.Text = "2"
+            Poll()
+            f.TB_Calc_Enter.Text = f.DistanceMP.Text
+            f.BT_Calc_Convert.PerformClick()
+            Assert.Equal(f.LB_VolumeBar.Text, f.TB_CALC_VALUE.Text)
+        Finally
+            If f.Panel_Calc.Visible Then f.B_Calculations.PerformClick()
+            Environment.SetEnvironmentVariable("LPU_DISTANCE", Nothing)
+            Receive()
+            f.B_Main.PerformClick()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Utilities()
         Dim f As Form1 = MainForm()
         Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".txt")
