@@ -3,9 +3,9 @@
 ' GetInReportData and Timer1_Tick use: [report ID 0, 1, command, data...]. Commands 1-6 read a
 ' parameter bank, 8 polls the live reading, 10-17 write a bank, 20 resets (data byte 0 = 2
 ' parameters, 3 total, 4 non-resettable total, 5 all three) and asks for a new read, 21 and 22
-' select banks. The live reading comes from the settings LPU_DISTANCE (feet, default 5),
-' LPU_TEMPERATURE (°C, default 20), LPU_SIGNAL (0-7, default 3) and LPU_VOLUME (default 0), read
-' at each poll.
+' select banks. The live reading comes from the settings LPU_DISTANCE (distance to the target,
+' feet, default 5), LPU_TEMPERATURE (°C, default 20), LPU_SIGNAL (0-7, default 3) and LPU_VOLUME
+' (default 0), read at each poll.
 Friend Module LpuSensor
 
     Friend ReadOnly HidGuid As New Guid("4d1e55b2-f16f-11cf-88cb-001111000030")
@@ -71,6 +71,9 @@ Friend Module LpuSensor
         Reply(4) = CByte(Setting("LPU_TEMPERATURE", 20) + 100)
         Reply(5) = CByte(Setting("LPU_SIGNAL", 3))
         Dim counts As Integer = CInt(Setting("LPU_DISTANCE", 5) * 900)
+        ' In every output type but Distance (byte 2 of bank 1 is 1) the count is the level: Max
+        ' Distance (word 3 of bank 2, grid row 20) less the distance, not below 0.
+        If Memory(2) <> 1 Then counts = Math.Max(Memory(22) * 256 + Memory(23) - counts, 0)
         Reply(6) = CByte(counts \ 256)
         Reply(7) = CByte(counts And 255)
         PutSingle(Reply, 8, Setting("LPU_VOLUME", 0))

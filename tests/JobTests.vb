@@ -48,11 +48,19 @@ Public Class JobTests
             Raise(f.TB_Temperature, "OnDoubleClick")
             Poll()
             Assert.Equal("Temperature = 88 F", f.TB_Temperature.Text)
+
+            ' Level: Max Distance 10 ft less 7.5 ft to the target.
+            f.B_SetupBasic.PerformClick()
+            f.CB_OutputFunction_View.SelectedIndex = 1
+            f.B_Send.PerformClick()
+            Settle()
+            Poll()
+            Assert.Equal({"2.50", "Distance = 7.50 ft"}, {f.DistanceMP.Text, f.TB_DistanceT.Text})
         Finally
             If TempCF = 1 Then Raise(f.TB_Temperature, "OnDoubleClick")
             Environment.SetEnvironmentVariable("LPU_DISTANCE", Nothing)
             Environment.SetEnvironmentVariable("LPU_TEMPERATURE", Nothing)
-            Poll()
+            FactoryReset()
         End Try
     End Sub
 
