@@ -9,7 +9,7 @@ Partial Public Class Form1
 
     Sub ShowVolume()
         Dim DistD, DistTotal, DistVolumeT As String
-        Dim d0, d1, d2, d3, d4, d6 As Double
+        Dim d0, d1 As Double
         Dim DistucMP As String = "0"
 
 
