@@ -845,7 +845,7 @@ Partial Public Class Form1
 
     Private Sub SendDataOne_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SendDataOne.Click
         Timer1.Enabled = False
-        ComandFlag = 5
+        ComandFlag = 1
         CommFlag = 0
         Timer1.Enabled = True
     End Sub

@@ -84,7 +84,9 @@ Partial Public Class Form1
 
         ' The bitmap takes the form's size before the resize to 700 x 650 below, so it matches the
         ' designer size, not the final window.
-        mBitmap = New Bitmap(Me.Size.Width, Me.Size.Height, Me.CreateGraphics)
+        Using formGraphics As Graphics = Me.CreateGraphics
+            mBitmap = New Bitmap(Me.Size.Width, Me.Size.Height, formGraphics)
+        End Using
 
 
         mGraphic = Graphics.FromImage(mBitmap)
@@ -440,9 +442,9 @@ Partial Public Class Form1
         End If
         If CB_OutputFunction.SelectedIndex = 5 Then
 
-            Disp4Desc = "(0 - " & Convert.ToString(TB_MinDistance.Text) & " in)"
+            Disp4Desc = "(0 - " & Convert.ToString(TB_MinDistance.Text) & " " & L_DistUnits.Text & ")"
 
-            Disp4Alarm = "(0 - " & Convert.ToString(TB_MinDistance.Text) & " in)"
+            Disp4Alarm = "(0 - " & Convert.ToString(TB_MinDistance.Text) & " " & L_DistUnits.Text & ")"
 
         End If
 

@@ -147,7 +147,7 @@ Partial Class Form1
         '
         Me.CB_Equation.Font = New System.Drawing.Font("Bookman Old Style", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.CB_Equation.FormattingEnabled = True
-        Me.CB_Equation.Items.AddRange(New Object() {"Q=KHⁿ", "Q=KLHⁿ", "Q=K[L-XH]Hⁿ", "Q=k[B-A/D]ⁿ¹Pⁿ²"})
+        Me.CB_Equation.Items.AddRange(New Object() {"Q=KHⁿ", "Q=KLHⁿ", "Q=K[L-XH]Hⁿ", "Q=k[H/D]ⁿ¹Dⁿ²"})
         Me.CB_Equation.Location = New System.Drawing.Point(165, 47)
         Me.CB_Equation.Name = "CB_Equation"
         Me.CB_Equation.Size = New System.Drawing.Size(168, 27)

@@ -869,9 +869,9 @@ Partial Public Class Form1
                     L_Parm4.Text = parmdata(4)
                     L_Parm4_ft3.Text = ParmUnits(0)
                     L_Parm5.Text = parmdata(5)
-                    L_Parm4_ft3.Text = ParmUnits(0)
+                    L_Parm5_ft3.Text = ParmUnits(0)
                     L_Parm6.Text = parmdata(6)
-                    L_Parm4_ft3.Text = ParmUnits(0)
+                    L_Parm6_ft3.Text = ParmUnits(1)
 
                     L_Parm4_ft3.Visible = True
                     L_Parm6_ft3.Visible = True
@@ -951,7 +951,7 @@ Partial Public Class Form1
                     L_Parm4_ft3.Visible = True
                     L_Parm6_ft3.Visible = True
 
-                    TB_Equation.Text = "Q=K(B-A/D)ⁿ¹Pⁿ²"
+                    TB_Equation.Text = "Q=K(H/D)ⁿ¹Dⁿ²"
                 End If
 
             End If                      'end of cb_Flow=0

@@ -216,22 +216,25 @@ Partial Public Class Form1
             End If
 
             If CB_FlowType.SelectedIndex = 1 Then
-                ' Weir types 0 to 3 call neither FeetToK nor MeterToK. TB_Parm4 gets whatever KC
-                ' the last conversion left.
+                ' Weir types 0 to 3 convert the K that their setup screen shows in TB_FlowSelect.
                 If CB_WeirType.SelectedIndex = 0 Then 'Pipe weir
+                    If CB_Units.SelectedIndex > 1 Then MeterToK(4680) Else FeetToK(8.69)
                     TB_Parm4.Text = Convert.ToString(KC)
                     TB_Parm5.Text = "1.880"
                     TB_Parm7.Text = "2.480"
                 End If
                 If CB_WeirType.SelectedIndex = 1 Then 'Rectangular weir with end contractions
+                    If CB_Units.SelectedIndex > 1 Then MeterToK(1838) Else FeetToK(3.33)
                     TB_Parm4.Text = Convert.ToString(KC)
                     TB_Parm5.Text = "1.500"
                 End If
                 If CB_WeirType.SelectedIndex = 2 Then 'Rectangular weir without end contractions
+                    If CB_Units.SelectedIndex > 1 Then MeterToK(1838) Else FeetToK(3.33)
                     TB_Parm4.Text = Convert.ToString(KC)
                     TB_Parm5.Text = "1.500"
                 End If
                 If CB_WeirType.SelectedIndex = 3 Then 'Trapazoidal weir
+                    If CB_Units.SelectedIndex > 1 Then MeterToK(1859) Else FeetToK(3.367)
                     TB_Parm4.Text = Convert.ToString(KC)
                     TB_Parm5.Text = "1.500"
                 End If
@@ -604,6 +607,11 @@ Partial Public Class Form1
         ' Pushes the bitmap to the panel at once. P_Main_Paint draws the same bitmap again
         ' whenever the panel repaints.
         g3.DrawImage(mBitmap, 0, 0)
+        g3.Dispose()
+        sigN.Dispose()
+        sigF.Dispose()
+        myPen.Dispose()
+        WPen.Dispose()
 
     End Sub
 
@@ -621,6 +629,8 @@ Partial Public Class Form1
         'Force Image into P_Main
         Dim g3 = P_Main.CreateGraphics
         g3.DrawImage(mBitmap, 0, 0)
+        g3.Dispose()
+        sigF.Dispose()
 
     End Sub
 #End Region
@@ -684,7 +694,8 @@ Partial Public Class Form1
         dmA = MaxmA - MinmA
 
         ' Equal setpoints take the falling branch with dmASetPt = 0. Double division then yields
-        ' NaN or infinity instead of throwing. NaN passes both clamps unchanged.
+        ' NaN or infinity instead of throwing. Infinity is clamped, and NaN is taken as MinmA
+        ' below.
         If CB_OutputFunction.SelectedIndex = 0 Then
             If MaxmASetPt > MinmASetPt Then
                 dmASetPt = MaxmASetPt - MinmASetPt
@@ -803,6 +814,8 @@ Partial Public Class Form1
             End If
         End If
 
+
+        If Double.IsNaN(mA) Then mA = MinmA
 
         'Set savemA to current value for output during hold.
         If Dist < MaxDistance Then

@@ -160,14 +160,22 @@ Public Class JobTests
             f.BT_Populate.PerformClick()
             Assert.Equal({"2.5", "2.5"}, {f.TB_Parm4.Text, f.TB_Parm5.Text})
 
-            ' In metres, with the Parshall width chosen before the screen was rebuilt.
+            ' In metres, with the Parshall width and cut-throat size chosen before the screen was
+            ' rebuilt.
             f.CB_Units.SelectedIndex = 2
             f.CB_VolumeUnits.SelectedIndex = 3
             f.CB_FlowType.SelectedIndex = 0
             f.CB_FlumeType.SelectedIndex = 0
-            Assert.Equal("0.305 M", f.CB_Parshall.Text)
+            Assert.Equal({"0.305 M", "2.74 M (L)  0.305 M (W)"}, {f.CB_Parshall.Text, f.CB_CutThroat.Text})
             f.BT_Populate.PerformClick()
             Assert.Equal({"0.691", "1.522"}, {f.TB_Parm4.Text, f.TB_Parm5.Text})
+
+            ' A weir's K follows a flow rate chosen after its screen was set up: 1.838 M³/s.
+            f.CB_FlowType.SelectedIndex = 1
+            f.CB_WeirType.SelectedIndex = 1
+            f.CB_FlowRate.SelectedIndex = 1
+            f.BT_Populate.PerformClick()
+            Assert.Equal("110.28", f.TB_Parm4.Text)
         Finally
             Receive()
             f.B_Main.PerformClick()
@@ -379,6 +387,10 @@ Public Class JobTests
         Settle()
         f.DataGridView1.Rows(9).Cells(3).Value = "9"
         f.SendData.PerformClick()
+        Assert.True(TickUntil(Function() Logged("Send 8 bit parameters")))
+        Settle()
+        ' Send Selected Data is hidden; its click runs the same send.
+        Raise(f.SendDataOne, "OnClick")
         Assert.True(TickUntil(Function() Logged("Send 8 bit parameters")))
         Settle()
         For Each pair In {(f.ResetParameters, "Reset Parameters in sensor"), (f.ResetTotalFlow, "Reset Total Flow"),
