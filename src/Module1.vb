@@ -239,7 +239,7 @@ Module Module1
                     Form1.AccessForm("value", strr, var \ 2 + 45)
                     var += 2
                 Loop
-                Form1.AccessForm("value", " ", 78)
+                Form1.AccessForm("value", " ", 77)
             End If
             If Bank = 5 Then
 
@@ -502,16 +502,16 @@ Module Module1
 
         Temp = GetTickCount()
         Do
-        Loop Until GetTickCount() - Temp > Millisecond
+        Loop Until ((GetTickCount() - CLng(Temp)) And &HFFFFFFFFL) > Millisecond
     End Sub
     Sub Convert_SensorP_Tostring()
         Try
         Dim Var As Integer = 0
         Dim val1 As Integer
-        Dim Pressword As Integer
-        Do Until Var > 40
+        Dim Pressword As Long
+        Do Until Var > 44
             If Var < 36 Then
-                If Var = 17 Or 21 Or 23 Or 24 Then
+                If Var = 17 Or Var = 21 Or Var = 23 Or Var = 24 Then
 
                     val1 = SensorP(Var)
 
@@ -522,28 +522,28 @@ Module Module1
                     AccessFormStr(Var) = Convert.ToString(val1)
 
                 Else
-                    AccessFormStr(Var) = Convert.ToString(val1)
+                    AccessFormStr(Var) = Convert.ToString(SensorP(Var))
                 End If
             Else
                 If Var = 36 Then
                     ' Joins a high word and a low word: 1 and 2 give 65538.
-                    Pressword = SensorP(Var) * 65536 + SensorP(Var + 1)
+                    Pressword = SensorP(Var) * 65536L + SensorP(Var + 1)
                     AccessFormStr(36) = Convert.ToString(Pressword)
                 End If
                 If Var = 38 Then
-                    Pressword = SensorP(Var) * 65536 + SensorP(Var + 1)
+                    Pressword = SensorP(Var) * 65536L + SensorP(Var + 1)
                     AccessFormStr(37) = Convert.ToString(Pressword)
                 End If
                 If Var = 40 Then
-                    Pressword = SensorP(Var) * 65536 + SensorP(Var + 1)
+                    Pressword = SensorP(Var) * 65536L + SensorP(Var + 1)
                     AccessFormStr(38) = Convert.ToString(Pressword)
                 End If
                 If Var = 42 Then
-                    Pressword = SensorP(Var) * 65536 + SensorP(Var + 1)
+                    Pressword = SensorP(Var) * 65536L + SensorP(Var + 1)
                     AccessFormStr(39) = Convert.ToString(Pressword)
                 End If
                 If Var = 44 Then
-                    Pressword = SensorP(Var) * 65536 + SensorP(Var + 1)
+                    Pressword = SensorP(Var) * 65536L + SensorP(Var + 1)
                     AccessFormStr(40) = Convert.ToString(Pressword)
                 End If
                
@@ -557,7 +557,8 @@ Module Module1
         End Try
     End Sub
     ''' <summary>
-    ''' Reverse of Convert_SensorP_Tostring. Non-numeric text stores 0 at SensorP(Var).
+    ''' Reverse of Convert_SensorP_Tostring. Non-numeric text stores 0 in the word or the pair of
+    ''' words of that entry.
     ''' </summary>
     Sub Convert_AccessForm_ToSensorP()
         Try
@@ -568,7 +569,7 @@ Module Module1
         Do Until Var > 40
             If IsNumeric(AccessFormStr(Var)) Then
                 If Var < 36 Then
-                    If Var = 17 Or 21 Or 23 Or 24 Then
+                    If Var = 17 Or Var = 21 Or Var = 23 Or Var = 24 Then
                         RealNum = Convert.ToInt32(AccessFormStr(Var))
                         ' Entries above 32767 are stored as their signed 16-bit equivalent (40000
                         ' becomes -25536), which keeps the same bit pattern.
@@ -618,8 +619,11 @@ Module Module1
                         SensorP(45) = RealNum
                     End If
                 End If
-            Else
+            ElseIf Var < 36 Then
                 SensorP(Var) = 0
+            Else
+                SensorP(2 * Var - 36) = 0
+                SensorP(2 * Var - 35) = 0
             End If
             Var += 1
 

@@ -17,7 +17,7 @@ Module Module2
             ' At or below f4 the radius shrinks linearly with fd, and the cap height becomes fd.
             f3 = f3 * fd / f4
             f4 = fd
-            c = Int(PI * f4 * ((3 * f3 ^ 2) + f4 ^ 2)) / 6
+            c = PI * f4 * ((3 * f3 ^ 2) + f4 ^ 2) / 6
         End If
         SCTWHB = c
     End Function
@@ -33,9 +33,10 @@ Module Module2
             a = PI * f3 ^ 2 * (fd - f5)
             c = a + b
         Else
-            ' If f3 is not larger than f4, the radius at the level stays f3.
+            ' The radius at the level grows from f4 at the bottom to f3 at f5. If f3 is not larger
+            ' than f4, it stays f3.
             If f3 > f4 Then a = f3 - f4 Else a = 0
-            f3 = f3 - (a * fd) / f5
+            f3 = f3 - a + (a * fd) / f5
             f5 = fd
             c = PI * f5 * (f3 ^ 2 + f4 ^ 2 + f3 * f4) / 3
         End If
@@ -58,7 +59,7 @@ Module Module2
             f2 = f4 + (f2 - f4) * fd / f6
             b = f5 + (f3 - f5) * fd / f6
             a = (f2 * b + f4 * f5) / 2
-            c = a * f6
+            c = a * fd
         End If
         SRT = c
     End Function
@@ -73,7 +74,7 @@ Module Module2
         If fd < f5 Then b = fd / f5 : c = a * b Else b = (fd - f5) / f5 : c = (a * b) + a
         ' Circular segment area times length f3. At half full (f2=2, fd=1) d is π/2 ≈ 1.571 per
         ' unit length. A negative fd pushes b/f5 above 1 and Acos returns NaN.
-        If fd < f5 Then b = f5 - fd : d = f5 * f5 * Math.Acos(b / f5) - b * Math.Sqrt(f5 * f5 - b * b) Else b = 2 * f5 - fd : d = f5 * f5 * Math.Acos(b / f5) - b * Math.Sqrt(f5 * f5 - b * b) : d = d + PI / 2 * f5 * f5
+        If fd < f5 Then b = f5 - fd : d = f5 * f5 * Math.Acos(b / f5) - b * Math.Sqrt(f5 * f5 - b * b) Else b = fd - f5 : d = f5 * f5 * Math.Acos(b / f5) - b * Math.Sqrt(f5 * f5 - b * b) : d = PI * f5 * f5 - d
         d = d * f3 : c = 2 * c + d
         HCT = c
     End Function

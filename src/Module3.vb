@@ -122,7 +122,7 @@ Module Module3
         If unit = 4 Then value = value / 304.8
         value = value * CPF
         ' A result beyond Integer range throws OverflowException in the conversion on Return.
-        x = value + 0.5
+        x = Int(value + 0.5)
         Return x
     End Function
 
@@ -170,11 +170,10 @@ Module Module3
 
     Public Function KC_Display(ByVal KC As Double) As String
         Dim DPV As String = "0"
-        ' Values of exactly 1000, 100, 10 or 1 match no branch and return "0".
-        If KC > 1000 Then DPV = Format(KC, "######")
-        If KC < 1000 And KC > 100 Then DPV = Format(KC, "###.000")
-        If KC < 100 And KC > 10 Then DPV = Format(KC, "##.000")
-        If KC < 10 And KC > 1 Then DPV = Format(KC, "##.000")
+        If KC >= 1000 Then DPV = Format(KC, "######")
+        If KC < 1000 And KC >= 100 Then DPV = Format(KC, "###.000")
+        If KC < 100 And KC >= 10 Then DPV = Format(KC, "##.000")
+        If KC < 10 And KC >= 1 Then DPV = Format(KC, "##.000")
         If KC < 1 Then DPV = Format(KC, "0.000")
         ' KC is passed ByVal, so the parsed value never reaches the caller.
         KC = Double.Parse(DPV)
@@ -184,8 +183,8 @@ Module Module3
 
     Public Function DecimalPoint(ByVal DPV As Double) As String
         Dim DV As String = "0"
-        ' Exactly 10000 matches no branch and returns "0". Example: 1234.56 gives "1234.6".
-        If DPV > 10000 Then DV = Format(DPV, "#####")
+        ' Example: 1234.56 gives "1234.6".
+        If DPV >= 10000 Then DV = Format(DPV, "#####")
         If DPV < 10000 And DPV >= 1000 Then DV = Format(DPV, "####.0")
         If DPV < 1000 And DPV >= 100 Then DV = Format(DPV, "###.00")
         If DPV < 100 And DPV >= 10 Then DV = Format(DPV, "##.000")

@@ -7,9 +7,13 @@ Public Class RuleTests
     <Fact>
     Public Sub TankAndFlowFormulas()
         Assert.Equal(8.378, SCTWHB(3, 2, 1), 3)
+        Assert.Equal(Math.PI / 12, SCTWHB(0.5, 2, 1), 6)
         Assert.Equal(11 * Math.PI, SCTWCB(4, 4, 2, 3), 6)
+        Assert.Equal(7 * Math.PI, SCTWCB(3, 4, 2, 3), 6)
         Assert.Equal(10, SRT(3, 2, 2, 0, 0, 1), 6)
+        Assert.Equal(0, SRT(0, 2, 2, 1, 1, 1), 6)
         Assert.Equal(Math.PI / 2, HCT(1, 2, 1, 0), 6)
+        Assert.Equal(2 * Math.PI / 3 + Math.Sqrt(3) / 4, HCT(1.5, 2, 1, 0), 6)
         Assert.Equal(4 * Math.PI / 3, ST(2, 2), 6)
         Assert.Equal(16, Equation1(4, 2, 1.5), 6)
         Assert.Equal(48, Equation2(4, 2, 1.5, 3), 6)
@@ -29,8 +33,12 @@ Public Class RuleTests
         Assert.Equal(1.23, feettounit(1, 1.234))
         Assert.Equal({"1.23", "14.8", "0.376", "376"}, {feettounits(1, 1.234), feettounits(2, 1.234), feettounits(3, 1.234), feettounits(4, 1.234)})
         Assert.Equal({"1.50", "1.5", "1.500", "2"}, {DecimalPlace(1, 1.5), DecimalPlace(2, 1.5), DecimalPlace(3, 1.5), DecimalPlace(4, 1.5)})
-        Assert.Equal({"1234", "150.500", "12.250", "0.500", "0"}, {KC_Display(1234.4), KC_Display(150.5), KC_Display(12.25), KC_Display(0.5), KC_Display(1000)})
-        Assert.Equal({"12346", "1234.6", "123.46", "12.346", "0.123", "0"}, {DecimalPoint(12345.6), DecimalPoint(1234.56), DecimalPoint(123.456), DecimalPoint(12.3456), DecimalPoint(0.1234), DecimalPoint(10000)})
+        Assert.Equal({"1234", "150.500", "12.250", "0.500", "1000"}, {KC_Display(1234.4), KC_Display(150.5), KC_Display(12.25), KC_Display(0.5), KC_Display(1000)})
+        Assert.Equal({"12346", "1234.6", "123.46", "12.346", "0.123", "10000"}, {DecimalPoint(12345.6), DecimalPoint(1234.56), DecimalPoint(123.456), DecimalPoint(12.3456), DecimalPoint(0.1234), DecimalPoint(10000)})
+        ' The fourth 32-bit entry joins words 42 and 43.
+        SensorP(42) = 1 : SensorP(43) = 2
+        Convert_SensorP_Tostring()
+        Assert.Equal("65538", AccessFormStr(39))
     End Sub
 
     <Fact>
