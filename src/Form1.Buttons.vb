@@ -1,5 +1,4 @@
 Imports System.Windows.Forms
-Imports System.IO.Ports
 Imports System.Drawing.Drawing2D
 Imports System.Drawing.Printing
 

@@ -17,7 +17,7 @@ Partial Class Form1
     Public WithEvents TB_DistanceV As System.Windows.Forms.TextBox
     Public WithEvents TB_DistanceT As System.Windows.Forms.TextBox
     Public WithEvents TB_Temperature As System.Windows.Forms.TextBox
-    Public WithEvents B_Exit_Renamed As System.Windows.Forms.Button
+    Public WithEvents B_Exit As System.Windows.Forms.Button
     Public WithEvents B_Receive As System.Windows.Forms.Button
     Public WithEvents B_Send As System.Windows.Forms.Button
     Public WithEvents TB_MessUSB As System.Windows.Forms.Label

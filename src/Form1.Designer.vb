@@ -191,7 +191,7 @@ Partial Class Form1
         Me.B_RESET_TEST = New System.Windows.Forms.Button()
         Me.TB_SPB_Sent = New System.Windows.Forms.TextBox()
         Me.TB_DistanceT = New System.Windows.Forms.TextBox()
-        Me.B_Exit_Renamed = New System.Windows.Forms.Button()
+        Me.B_Exit = New System.Windows.Forms.Button()
         Me.SPB_Sent = New System.Windows.Forms.ProgressBar()
         Me.Panel_Calc = New System.Windows.Forms.Panel()
         Me.TB_Calc_Enter = New System.Windows.Forms.TextBox()

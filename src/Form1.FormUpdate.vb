@@ -73,10 +73,10 @@ Partial Public Class Form1
         ' Only 0 to 3 are used directly as the gain control index. Any larger value falls back to
         ' index 0 and is reported in TB_Errors, so the form still loads.
         If DataGridView1.Rows(11).Cells(3).Value < 4 Then
-            CB_GainControl.SelectedIndex = CInt(Convert.ToInt16(DataGridView1.Rows(11).Cells(3).Value))
+            CB_GainControl.SelectedIndex = Convert.ToInt16(DataGridView1.Rows(11).Cells(3).Value)
         Else
             CB_GainControl.SelectedIndex = 0
-            TB_Errors.Text = "Error: Gain Control Value =" & CStr(CInt(Convert.ToInt16(DataGridView1.Rows(11).Cells(3).Value)))
+            TB_Errors.Text = "Error: Gain Control Value =" & CStr(Convert.ToInt16(DataGridView1.Rows(11).Cells(3).Value))
         End If
         DGV_Function.Rows(11).Cells(1).Value = CB_GainControl.Text
         CB_GainControl.Enabled = True
@@ -95,11 +95,11 @@ Partial Public Class Form1
         CB_TempComp.Visible = True
         TB_TempComp.Visible = False
 
-        CB_ResponseTime.SelectedIndex = CInt(Convert.ToInt16(DataGridView1.Rows(13).Cells(3).Value - 1))
+        CB_ResponseTime.SelectedIndex = Convert.ToInt16(DataGridView1.Rows(13).Cells(3).Value - 1)
         DGV_Function.Rows(13).Cells(1).Value = CB_ResponseTime.Text
         CB_ResponseTime.Enabled = True
 
-        CB_FailSafe.SelectedIndex = CInt(Convert.ToInt16(DataGridView1.Rows(14).Cells(3).Value))
+        CB_FailSafe.SelectedIndex = Convert.ToInt16(DataGridView1.Rows(14).Cells(3).Value)
         DGV_Function.Rows(14).Cells(1).Value = CB_FailSafe.Text
         CB_FailSafe.Enabled = True
 

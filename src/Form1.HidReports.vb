@@ -65,7 +65,7 @@ Partial Public Class Form1
     Private Function FindTheHid() As Boolean
 
         Dim DevicePathName(127) As String
-        Dim deviceFlag As Integer
+        Dim memberIndex As Integer
         Dim hidGuid As System.Guid
         Dim ProductID As Integer
         Dim Result As Boolean
@@ -101,7 +101,7 @@ Partial Public Class Form1
 
                 ' Open a handle to the device.
 
-                deviceFlag = 0
+                memberIndex = 0
 
                 ' The loop examines up to 128 paths in the order FindDeviceFromGuid returned them
                 ' and stops at the first vendor and product ID match.
@@ -110,7 +110,7 @@ Partial Public Class Form1
                     ' Access 0 opens the device only for querying attributes, which also works for
                     ' devices that Windows holds exclusively. Share mode 3 lets other handles read
                     ' and write, and creation mode 3 is OPEN_EXISTING.
-                    hidHandle = FileIO.CreateFile(DevicePathName(deviceFlag), 0, _
+                    hidHandle = FileIO.CreateFile(DevicePathName(memberIndex), 0, _
                     3, IntPtr.Zero, 3, 0, 0)
 
                     Debug.WriteLine(MyDebugging.ResultOfAPICall("CreateFile"))
@@ -158,7 +158,7 @@ Partial Public Class Form1
                                 myDeviceDetected = True
                                 ' OnDeviceChange compares arrival and removal messages against
                                 ' this path.
-                                myDevicePathName = DevicePathName(deviceFlag)
+                                myDevicePathName = DevicePathName(memberIndex)
 
                             Else
 
@@ -186,9 +186,9 @@ Partial Public Class Form1
 
                     ' Keep looking until we find the device or there are no devices left to examine.
 
-                    deviceFlag = (deviceFlag + 1)
+                    memberIndex = (memberIndex + 1)
 
-                Loop Until (myDeviceDetected Or (deviceFlag = DevicePathName.Length))
+                Loop Until (myDeviceDetected Or (memberIndex = DevicePathName.Length))
 
             End If
 
@@ -287,9 +287,6 @@ Partial Public Class Form1
                     DataGridView1.Rows(ii).Cells(2).Value = formText
                 Case "value"
                     DataGridView1.Rows(ii).Cells(3).Value = formText
-                    If ((ii = 0) Or (ii = 20) Or (ii = 21)) Then
-
-                    End If
                     ' data grid hart
                 Case "addressD"
                     DataGridView2.Rows(ii).Cells(0).Value = formText
@@ -520,15 +517,14 @@ Partial Public Class Form1
     Public Sub SendForParm(ByVal address As Integer, ByVal NumbReg As Byte)
 
         Try
-            Dim fnow(4) As Byte
-            Dim resp_32_low As Integer
-            Dim nnnn As Long = 0
-            Dim outR4 As Single
-            Dim zz2 As Integer
+            Dim floatBytes(4) As Byte
+            Dim cellValue As Integer
+            Dim floatValue As Single
+            Dim row As Integer
 
             ' Declare an array to hold the Output report data.
 
-            Dim writeHByte() As Byte = Nothing
+            Dim outputReportBuffer() As Byte = Nothing
 
             ' Success/failure flag
             Dim Result As Boolean = False
@@ -564,7 +560,7 @@ Partial Public Class Form1
                     ' The Output report buffer size includes the report ID (which starts with 0)
                     ' so OutputReportByteLength = the number of data bytes + 1.
 
-                    ReDim Preserve writeHByte(MyHid.Capabilities.OutputReportByteLength - 1)
+                    ReDim Preserve outputReportBuffer(MyHid.Capabilities.OutputReportByteLength - 1)
 
 
                     ' Every command shares one header: byte 0 is report ID 0, byte 1 is 1 and byte
@@ -572,12 +568,12 @@ Partial Public Class Form1
                     ' address is between 0 and 255.
                     If Module1.ComandFlag = 3 Then
 
-                        writeHByte(0) = CByte(0)
-                        writeHByte(1) = CByte(1)
-                        writeHByte(2) = CByte(address)
-                        writeHByte(3) = CByte(0)
-                        writeHByte(4) = CByte(0)
-                        writeHByte(5) = CByte(0)
+                        outputReportBuffer(0) = 0
+                        outputReportBuffer(1) = 1
+                        outputReportBuffer(2) = CByte(address)
+                        outputReportBuffer(3) = 0
+                        outputReportBuffer(4) = 0
+                        outputReportBuffer(5) = 0
 
                     End If
 
@@ -587,27 +583,27 @@ Partial Public Class Form1
                     If Module1.ComandFlag = 2 Then
 
 
-                        writeHByte(0) = CByte(0)
+                        outputReportBuffer(0) = 0
 
-                        writeHByte(1) = CByte(1)
+                        outputReportBuffer(1) = 1
 
-                        writeHByte(2) = CByte(address)
+                        outputReportBuffer(2) = CByte(address)
 
-                        writeHByte(3) = NumbReg
+                        outputReportBuffer(3) = NumbReg
 
-                        writeHByte(4) = CByte(0)
+                        outputReportBuffer(4) = 0
 
-                        writeHByte(5) = CByte(0)
+                        outputReportBuffer(5) = 0
 
                     End If
                     If Module1.ComandFlag = 0 Then
 
-                        writeHByte(0) = CByte(0)
-                        writeHByte(1) = CByte(1)
-                        writeHByte(2) = CByte(address)
-                        writeHByte(3) = CByte(0)
-                        writeHByte(4) = CByte(0)
-                        writeHByte(5) = CByte(0)
+                        outputReportBuffer(0) = 0
+                        outputReportBuffer(1) = 1
+                        outputReportBuffer(2) = CByte(address)
+                        outputReportBuffer(3) = 0
+                        outputReportBuffer(4) = 0
+                        outputReportBuffer(5) = 0
 
                     End If
 
@@ -616,19 +612,18 @@ Partial Public Class Form1
                     ' Rows 16, 31, 44 and 77 fall between the runs and are never sent. For an
                     ' address outside 10 to 17, only the three header bytes are set.
                     If Module1.ComandFlag = 1 Then
-                        writeHByte(0) = CByte(0)
-                        writeHByte(1) = CByte(1)
-                        writeHByte(2) = CByte(address)
+                        outputReportBuffer(0) = 0
+                        outputReportBuffer(1) = 1
+                        outputReportBuffer(2) = CByte(address)
 
                         ' Sixteen single-byte values from rows 0 to 15 fill bytes 3 to 18.
                         ' Convert.ToInt32 throws on text that is not a whole number, and
                         ' Convert.ToByte throws OverflowException for a cell below 0 or above 255.
                         If address = 10 Then
-                            For zz2 = 0 To 15
-                                resp_32_low = Convert.ToInt32(DataGridView1.Rows(zz2).Cells(3).Value)
-                                writeHByte(zz2 + 3) = Convert.ToByte(resp_32_low)
+                            For row = 0 To 15
+                                cellValue = Convert.ToInt32(DataGridView1.Rows(row).Cells(3).Value)
+                                outputReportBuffer(row + 3) = Convert.ToByte(cellValue)
                             Next
-                            zz2 = 0
 
                         End If
 
@@ -636,12 +631,11 @@ Partial Public Class Form1
                         ' first. For example, 1000 goes out as 3, 232. A cell below 0 or above
                         ' 65535 makes Convert.ToByte throw.
                         If address = 11 Then
-                            For zz2 = 0 To 13
-                                resp_32_low = Convert.ToInt32(DataGridView1.Rows(zz2 + 17).Cells(3).Value)
-                                writeHByte(zz2 * 2 + 3) = Convert.ToByte(resp_32_low \ 256)
-                                writeHByte(zz2 * 2 + 4) = Convert.ToByte(resp_32_low And 255)
+                            For row = 0 To 13
+                                cellValue = Convert.ToInt32(DataGridView1.Rows(row + 17).Cells(3).Value)
+                                outputReportBuffer(row * 2 + 3) = Convert.ToByte(cellValue \ 256)
+                                outputReportBuffer(row * 2 + 4) = Convert.ToByte(cellValue And 255)
                             Next
-                            zz2 = 0
 
                         End If
 
@@ -651,44 +645,41 @@ Partial Public Class Form1
                         ' first. For example, 1.0 goes out as 3F 80 00 00.
                         If address = 12 Then
 
-                            For zz2 = 0 To 11
+                            For row = 0 To 11
 
-                                outR4 = Convert.ToSingle(DataGridView1.Rows(zz2 + 32).Cells(3).Value)
+                                floatValue = Convert.ToSingle(DataGridView1.Rows(row + 32).Cells(3).Value)
 
-                                fnow = BitConverter.GetBytes(outR4)
+                                floatBytes = BitConverter.GetBytes(floatValue)
 
-                                writeHByte((zz2 * 4) + 3) = fnow(3)
-                                writeHByte((zz2 * 4) + 4) = fnow(2)
-                                writeHByte((zz2 * 4) + 5) = fnow(1)
-                                writeHByte((zz2 * 4) + 6) = fnow(0)
+                                outputReportBuffer((row * 4) + 3) = floatBytes(3)
+                                outputReportBuffer((row * 4) + 4) = floatBytes(2)
+                                outputReportBuffer((row * 4) + 5) = floatBytes(1)
+                                outputReportBuffer((row * 4) + 6) = floatBytes(0)
                             Next
-                            zz2 = 0
 
                         End If
 
                         ' This uses the same high-byte-first 16-bit layout as address 11, taking
                         ' rows 45 to 60 into bytes 3 to 34.
                         If address = 13 Then
-                            For zz2 = 0 To 15
+                            For row = 0 To 15
 
-                                resp_32_low = Convert.ToInt32(DataGridView1.Rows(zz2 + 45).Cells(3).Value)
-                                writeHByte(zz2 * 2 + 3) = Convert.ToByte(resp_32_low \ 256)
-                                writeHByte(zz2 * 2 + 4) = Convert.ToByte(resp_32_low And 255)
+                                cellValue = Convert.ToInt32(DataGridView1.Rows(row + 45).Cells(3).Value)
+                                outputReportBuffer(row * 2 + 3) = Convert.ToByte(cellValue \ 256)
+                                outputReportBuffer(row * 2 + 4) = Convert.ToByte(cellValue And 255)
                             Next
-                            zz2 = 0
 
                         End If
 
                         ' This uses the same 16-bit layout again, taking rows 61 to 76 into bytes
                         ' 3 to 34.
                         If address = 14 Then
-                            For zz2 = 0 To 15
+                            For row = 0 To 15
 
-                                resp_32_low = Convert.ToInt32(DataGridView1.Rows(zz2 + 61).Cells(3).Value)
-                                writeHByte(zz2 * 2 + 3) = Convert.ToByte(resp_32_low \ 256)
-                                writeHByte(zz2 * 2 + 4) = Convert.ToByte(resp_32_low And 255)
+                                cellValue = Convert.ToInt32(DataGridView1.Rows(row + 61).Cells(3).Value)
+                                outputReportBuffer(row * 2 + 3) = Convert.ToByte(cellValue \ 256)
+                                outputReportBuffer(row * 2 + 4) = Convert.ToByte(cellValue And 255)
                             Next
-                            zz2 = 0
 
                         End If
 
@@ -696,18 +687,17 @@ Partial Public Class Form1
                         ' must therefore be at least 63 bytes long, or the index throws.
                         If address = 15 Then
 
-                            For zz2 = 0 To 14
+                            For row = 0 To 14
 
-                                outR4 = Convert.ToSingle(DataGridView1.Rows(zz2 + 78).Cells(3).Value)
+                                floatValue = Convert.ToSingle(DataGridView1.Rows(row + 78).Cells(3).Value)
 
-                                fnow = BitConverter.GetBytes(outR4)
+                                floatBytes = BitConverter.GetBytes(floatValue)
 
-                                writeHByte((zz2 * 4) + 3) = fnow(3)
-                                writeHByte((zz2 * 4) + 4) = fnow(2)
-                                writeHByte((zz2 * 4) + 5) = fnow(1)
-                                writeHByte((zz2 * 4) + 6) = fnow(0)
+                                outputReportBuffer((row * 4) + 3) = floatBytes(3)
+                                outputReportBuffer((row * 4) + 4) = floatBytes(2)
+                                outputReportBuffer((row * 4) + 5) = floatBytes(1)
+                                outputReportBuffer((row * 4) + 6) = floatBytes(0)
                             Next
-                            zz2 = 0
 
                         End If
 
@@ -715,36 +705,34 @@ Partial Public Class Form1
                         ' reversed byte order as address 12.
                         If address = 16 Then
 
-                            For zz2 = 0 To 14
+                            For row = 0 To 14
 
-                                outR4 = Convert.ToSingle(DataGridView1.Rows(zz2 + 93).Cells(3).Value)
+                                floatValue = Convert.ToSingle(DataGridView1.Rows(row + 93).Cells(3).Value)
 
-                                fnow = BitConverter.GetBytes(outR4)
+                                floatBytes = BitConverter.GetBytes(floatValue)
 
-                                writeHByte((zz2 * 4) + 3) = fnow(3)
-                                writeHByte((zz2 * 4) + 4) = fnow(2)
-                                writeHByte((zz2 * 4) + 5) = fnow(1)
-                                writeHByte((zz2 * 4) + 6) = fnow(0)
+                                outputReportBuffer((row * 4) + 3) = floatBytes(3)
+                                outputReportBuffer((row * 4) + 4) = floatBytes(2)
+                                outputReportBuffer((row * 4) + 5) = floatBytes(1)
+                                outputReportBuffer((row * 4) + 6) = floatBytes(0)
                             Next
-                            zz2 = 0
 
                         End If
 
                         ' Two floats from rows 108 and 109 fill bytes 3 to 10.
                         If address = 17 Then
 
-                            For zz2 = 0 To 1
+                            For row = 0 To 1
 
-                                outR4 = Convert.ToSingle(DataGridView1.Rows(zz2 + 108).Cells(3).Value)
+                                floatValue = Convert.ToSingle(DataGridView1.Rows(row + 108).Cells(3).Value)
 
-                                fnow = BitConverter.GetBytes(outR4)
+                                floatBytes = BitConverter.GetBytes(floatValue)
 
-                                writeHByte((zz2 * 4) + 3) = fnow(3)
-                                writeHByte((zz2 * 4) + 4) = fnow(2)
-                                writeHByte((zz2 * 4) + 5) = fnow(1)
-                                writeHByte((zz2 * 4) + 6) = fnow(0)
+                                outputReportBuffer((row * 4) + 3) = floatBytes(3)
+                                outputReportBuffer((row * 4) + 4) = floatBytes(2)
+                                outputReportBuffer((row * 4) + 5) = floatBytes(1)
+                                outputReportBuffer((row * 4) + 6) = floatBytes(0)
                             Next
-                            zz2 = 0
 
                         End If
 
@@ -756,7 +744,7 @@ Partial Public Class Form1
 
             Dim MyOutputReportViaControlTransfer As New Hid.OutputReportViaControlTransfer
 
-            Result = MyOutputReportViaControlTransfer.Write(writeHByte, writeHandle)
+            Result = MyOutputReportViaControlTransfer.Write(outputReportBuffer, writeHandle)
 
         Catch ex As Exception
 
@@ -847,7 +835,7 @@ Partial Public Class Form1
 
                         For i = 0 To 63
 
-                            StorageBuffer(i) = CByte(0)
+                            StorageBuffer(i) = 0
 
                         Next i
 
@@ -886,7 +874,7 @@ Partial Public Class Form1
             Dim crc As Long = 0
             ' Declare an array to hold the Output report data.
 
-            Dim writeHByte() As Byte = Nothing
+            Dim outputReportBuffer() As Byte = Nothing
 
             ' Declare an array to hold an Input report.
 
@@ -918,11 +906,11 @@ Partial Public Class Form1
                     ' The Output report buffer size includes the report ID (which starts with 0)
                     ' so OutputReportByteLength = the number of data bytes + 1.
 
-                    ReDim Preserve writeHByte(MyHid.Capabilities.OutputReportByteLength - 1)
+                    ReDim Preserve outputReportBuffer(MyHid.Capabilities.OutputReportByteLength - 1)
 
                     ' Set the report ID to zero (the first byte of the data buffer).
 
-                    writeHByte(0) = CByte(0)
+                    outputReportBuffer(0) = 0
 
                     ' Store data to send in the data buffer.
 
@@ -931,31 +919,31 @@ Partial Public Class Form1
                     ' Check UBounds (number of bytes sent/expected) for error trapping 
                     ' (optional.)
 
-                    If UBound(writeHByte) > 1 Then
+                    If UBound(outputReportBuffer) > 1 Then
 
-                        writeHByte(1) = 1
-                        writeHByte(2) = 4
-                        writeHByte(3) = 1
-                        writeHByte(4) = 42
-                        writeHByte(5) = 0
-                        writeHByte(6) = 1
+                        outputReportBuffer(1) = 1
+                        outputReportBuffer(2) = 4
+                        outputReportBuffer(3) = 1
+                        outputReportBuffer(4) = 42
+                        outputReportBuffer(5) = 0
+                        outputReportBuffer(6) = 1
                         ' These assignments overwrite bytes 1 to 6 set just above, so only 1, 3,
                         ' 1, 143, 0, 26 are sent.
-                        writeHByte(1) = 1
-                        writeHByte(2) = 3
-                        writeHByte(3) = 1
-                        writeHByte(4) = 143 'output message
+                        outputReportBuffer(1) = 1
+                        outputReportBuffer(2) = 3
+                        outputReportBuffer(3) = 1
+                        outputReportBuffer(4) = 143 'output message
 
-                        writeHByte(5) = 0
-                        writeHByte(6) = 26
+                        outputReportBuffer(5) = 0
+                        outputReportBuffer(6) = 26
 
                         ' CRC16A receives the buffer and a count of 6. Convert.ToByte below throws
                         ' if crc is negative or above 65535.
-                        crc = CRC16A(writeHByte, 6)
+                        crc = CRC16A(outputReportBuffer, 6)
                         ' The CRC goes out low byte first: byte 7 holds the low byte and byte 8
                         ' the high byte. For example, &H1234 is sent as 34 12.
-                        writeHByte(8) = Convert.ToByte(crc \ 256)
-                        writeHByte(7) = Convert.ToByte(crc - (writeHByte(8) * 256))
+                        outputReportBuffer(8) = Convert.ToByte(crc \ 256)
+                        outputReportBuffer(7) = Convert.ToByte(crc - (outputReportBuffer(8) * 256))
 
 
                     End If
@@ -964,7 +952,7 @@ Partial Public Class Form1
                     Dim MyOutputReportViaControlTransfer As New Hid.OutputReportViaControlTransfer
 
 
-                    Result = MyOutputReportViaControlTransfer.Write(writeHByte, writeHandle)
+                    Result = MyOutputReportViaControlTransfer.Write(outputReportBuffer, writeHandle)
 
                 Else
 

@@ -613,19 +613,19 @@ Partial Class Form1
         Me.TB_DistanceT.TabStop = False
         Me.TB_DistanceT.Text = "Distance"
         '
-        'B_Exit_Renamed
+        'B_Exit
         '
-        Me.B_Exit_Renamed.BackColor = System.Drawing.Color.PeachPuff
-        Me.B_Exit_Renamed.Cursor = System.Windows.Forms.Cursors.Default
-        Me.B_Exit_Renamed.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.B_Exit_Renamed.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.B_Exit_Renamed.Location = New System.Drawing.Point(577, 459)
-        Me.B_Exit_Renamed.Name = "B_Exit_Renamed"
-        Me.B_Exit_Renamed.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.B_Exit_Renamed.Size = New System.Drawing.Size(95, 29)
-        Me.B_Exit_Renamed.TabIndex = 232
-        Me.B_Exit_Renamed.Text = "EXIT"
-        Me.B_Exit_Renamed.UseVisualStyleBackColor = False
+        Me.B_Exit.BackColor = System.Drawing.Color.PeachPuff
+        Me.B_Exit.Cursor = System.Windows.Forms.Cursors.Default
+        Me.B_Exit.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.B_Exit.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.B_Exit.Location = New System.Drawing.Point(577, 459)
+        Me.B_Exit.Name = "B_Exit"
+        Me.B_Exit.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.B_Exit.Size = New System.Drawing.Size(95, 29)
+        Me.B_Exit.TabIndex = 232
+        Me.B_Exit.Text = "EXIT"
+        Me.B_Exit.UseVisualStyleBackColor = False
         '
         'SPB_Sent
         '

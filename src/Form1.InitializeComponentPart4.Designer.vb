@@ -306,7 +306,7 @@ Partial Class Form1
         Me.P_Main.Controls.Add(Me.TB_DistanceV)
         Me.P_Main.Controls.Add(Me.TB_DistanceT)
         Me.P_Main.Controls.Add(Me.TB_Temperature)
-        Me.P_Main.Controls.Add(Me.B_Exit_Renamed)
+        Me.P_Main.Controls.Add(Me.B_Exit)
         Me.P_Main.Controls.Add(Me.B_Receive)
         Me.P_Main.Controls.Add(Me.B_Send)
         Me.P_Main.Controls.Add(Me.TB_MessUSB)

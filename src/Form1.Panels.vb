@@ -1,6 +1,3 @@
-Imports System.Net.Mail
-Imports System.IO.Ports
-
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
@@ -299,9 +296,9 @@ Partial Public Class Form1
     End Sub
 
     Sub LabelsUpdate()
-        Dim Disp4Alarm As String
+        Dim MinSetpointRange As String
 
-        Dim Disp4Desc As String
+        Dim MaxSetpointRange As String
 
 
         ' Row 0 of MaxMin holds the minimum setpoint range and row 1 the maximum. Column 0 is the
@@ -323,21 +320,21 @@ Partial Public Class Form1
         ' The title is set again on every call, so it replaces any earlier Text.
         Me.Text = "LPU-2428A"
 
-        Disp4Desc = "0"
+        MaxSetpointRange = "0"
 
-        Disp4Alarm = "0"
+        MinSetpointRange = "0"
 
         ' Feet and inches show the range from 0. Meters and millimetres below start at
         ' TB_MinDistance.
         If CB_Units.SelectedIndex = 0 Then
             L_DistUnits.Text = "ft"
 
-            Disp4Desc = "(0 - " & Convert.ToString(TB_MaxDistance.Text) & " ft)"
+            MaxSetpointRange = "(0 - " & TB_MaxDistance.Text & " ft)"
 
-            Disp4Alarm = "(0 - " & Convert.ToString(TB_MaxDistance.Text) & " ft)"
+            MinSetpointRange = "(0 - " & TB_MaxDistance.Text & " ft)"
 
-            L_LowDistSim.Text = "Low Distance Simulation " & Convert.ToString(TB_MinDistance.Text) & " - " & Convert.ToString(TB_MaxDistance.Text) & " ft"
-            L_HighDistSim.Text = "High Distance Simulation " & Convert.ToString(TB_MinDistance.Text) & " - " & Convert.ToString(TB_MaxDistance.Text) & " ft"
+            L_LowDistSim.Text = "Low Distance Simulation " & TB_MinDistance.Text & " - " & TB_MaxDistance.Text & " ft"
+            L_HighDistSim.Text = "High Distance Simulation " & TB_MinDistance.Text & " - " & TB_MaxDistance.Text & " ft"
             L_Offset.Text = "Offset (-3ft to +3 ft)"
             ' The fixed limits describe the same span in each unit: 25 ft = 300 in = 7.620 m =
             ' 7620 mm, and 3 ft = 36 in = 0.914 m.
@@ -348,12 +345,12 @@ Partial Public Class Form1
         If CB_Units.SelectedIndex = 1 Then
             L_DistUnits.Text = "in"
 
-            Disp4Desc = "(0 - " & Convert.ToString(TB_MaxDistance.Text) & " in)"
+            MaxSetpointRange = "(0 - " & TB_MaxDistance.Text & " in)"
 
-            Disp4Alarm = "(0 - " & Convert.ToString(TB_MaxDistance.Text) & " in)"
-            L_MinmASetpointType.Text = "(0 - " & Convert.ToString(TB_MaxDistance.Text) & " in)"
-            L_LowDistSim.Text = "Low Distance Simulation " & Convert.ToString(TB_MinDistance.Text) & " - " & Convert.ToString(TB_MaxDistance.Text) & " in"
-            L_HighDistSim.Text = "High Distance Simulation " & Convert.ToString(TB_MinDistance.Text) & " - " & Convert.ToString(TB_MaxDistance.Text) & " in"
+            MinSetpointRange = "(0 - " & TB_MaxDistance.Text & " in)"
+            L_MinmASetpointType.Text = "(0 - " & TB_MaxDistance.Text & " in)"
+            L_LowDistSim.Text = "Low Distance Simulation " & TB_MinDistance.Text & " - " & TB_MaxDistance.Text & " in"
+            L_HighDistSim.Text = "High Distance Simulation " & TB_MinDistance.Text & " - " & TB_MaxDistance.Text & " in"
             L_Offset.Text = "Offset (-36in to +36 in)"
             L_NearBlanking.Text = "Blanking (12 - 300 in)"
             L_Calc_Unit.Text = "(0 - 300 in)"
@@ -369,11 +366,11 @@ Partial Public Class Form1
                 L_DistUnits.Text = "M"
             End If
 
-            Disp4Desc = "(" & Convert.ToString(TB_MinDistance.Text) & " - " & Convert.ToString(TB_MaxDistance.Text) & " Meters)"
+            MaxSetpointRange = "(" & TB_MinDistance.Text & " - " & TB_MaxDistance.Text & " Meters)"
 
-            Disp4Alarm = "(" & Convert.ToString(TB_MinDistance.Text) & " - " & Convert.ToString(TB_MaxDistance.Text) & " Meters)"
-            L_LowDistSim.Text = "Low Distance Simulation " & Convert.ToString(TB_MinDistance.Text) & " - " & Convert.ToString(TB_MaxDistance.Text) & " M."
-            L_HighDistSim.Text = "High Distance Simulation " & Convert.ToString(TB_MinDistance.Text) & " - " & Convert.ToString(TB_MaxDistance.Text) & " M."
+            MinSetpointRange = "(" & TB_MinDistance.Text & " - " & TB_MaxDistance.Text & " Meters)"
+            L_LowDistSim.Text = "Low Distance Simulation " & TB_MinDistance.Text & " - " & TB_MaxDistance.Text & " M."
+            L_HighDistSim.Text = "High Distance Simulation " & TB_MinDistance.Text & " - " & TB_MaxDistance.Text & " M."
             L_Offset.Text = "Offset (-0.914M to +0.914 Meters)"
             L_NearBlanking.Text = "Blanking (0.300 - 7.620 Meters)"
             L_Calc_Unit.Text = "(0 - 7.620 Meters)"
@@ -381,11 +378,11 @@ Partial Public Class Form1
         If CB_Units.SelectedIndex = 3 Then
             L_DistUnits.Text = "mm"
 
-            Disp4Desc = "(" & Convert.ToString(TB_MinDistance.Text) & " - " & Convert.ToString(TB_MaxDistance.Text) & " mm)"
+            MaxSetpointRange = "(" & TB_MinDistance.Text & " - " & TB_MaxDistance.Text & " mm)"
 
-            Disp4Alarm = "(" & Convert.ToString(TB_MinDistance.Text) & " - " & Convert.ToString(TB_MaxDistance.Text) & " mm)"
-            L_LowDistSim.Text = "Low Distance Simulation " & Convert.ToString(TB_MinDistance.Text) & " - " & Convert.ToString(TB_MaxDistance.Text) & " mm"
-            L_HighDistSim.Text = "High Distance Simulation " & Convert.ToString(TB_MinDistance.Text) & " - " & Convert.ToString(TB_MaxDistance.Text) & " mm"
+            MinSetpointRange = "(" & TB_MinDistance.Text & " - " & TB_MaxDistance.Text & " mm)"
+            L_LowDistSim.Text = "Low Distance Simulation " & TB_MinDistance.Text & " - " & TB_MaxDistance.Text & " mm"
+            L_HighDistSim.Text = "High Distance Simulation " & TB_MinDistance.Text & " - " & TB_MaxDistance.Text & " mm"
             L_Offset.Text = "Offset (-914mm to +914 mm)"
             L_NearBlanking.Text = "Blanking (305 - 7620 mm)"
             L_Calc_Unit.Text = "(0 - 7620 mm)"
@@ -400,9 +397,9 @@ Partial Public Class Form1
                 MaxMin(0, 1) = Convert.ToDouble(Format(VT, "0.000"))
                 MaxMin(1, 0) = 0
                 MaxMin(1, 1) = Convert.ToDouble(Format(VT, "0.000"))
-                Disp4Desc = "(0 - " & Format(VT, "0.000") & ") Volume"
+                MaxSetpointRange = "(0 - " & Format(VT, "0.000") & ") Volume"
 
-                Disp4Alarm = "(0 - " & Format(VT, "0.000") & ") Volume"
+                MinSetpointRange = "(0 - " & Format(VT, "0.000") & ") Volume"
 
             Else
                 MaxMin(0, 0) = 0
@@ -412,9 +409,9 @@ Partial Public Class Form1
                 MaxMin(1, 1) = Convert.ToDouble(Format(VT, "0000"))
                 ' "##" prints nothing for a value that rounds to zero. VT = 0.4 shows "(0 - )
                 ' Volume".
-                Disp4Desc = "(0 - " & Format(VT, "##") & ") Volume"
+                MaxSetpointRange = "(0 - " & Format(VT, "##") & ") Volume"
 
-                Disp4Alarm = "(0 - " & Format(VT, "##") & ") Volume"
+                MinSetpointRange = "(0 - " & Format(VT, "##") & ") Volume"
 
             End If
         End If
@@ -424,10 +421,10 @@ Partial Public Class Form1
             MaxMin(0, 1) = Convert.ToDouble(Format(VT, "0000"))
             MaxMin(1, 0) = 0
             MaxMin(1, 1) = Convert.ToDouble(Format(VT, "0000"))
-            Disp4Desc = "(0 - " & Format(VT, "##") & ") Flow"
+            MaxSetpointRange = "(0 - " & Format(VT, "##") & ") Flow"
 
 
-            Disp4Alarm = "(0 - " & Format(VT, "##") & ") Flow"
+            MinSetpointRange = "(0 - " & Format(VT, "##") & ") Flow"
 
         End If
         If CB_OutputFunction.SelectedIndex = 4 Then
@@ -435,23 +432,23 @@ Partial Public Class Form1
             MaxMin(0, 1) = Convert.ToDouble(Format(VT, "0000"))
             MaxMin(1, 0) = 0
             MaxMin(1, 1) = Convert.ToDouble(Format(VT, "0000"))
-            Disp4Desc = "(0 - " & Format(VT, "##") & ") Volume"
+            MaxSetpointRange = "(0 - " & Format(VT, "##") & ") Volume"
 
-            Disp4Alarm = "(0 - " & Format(VT, "##") & ") Volume"
+            MinSetpointRange = "(0 - " & Format(VT, "##") & ") Volume"
 
         End If
         If CB_OutputFunction.SelectedIndex = 5 Then
 
-            Disp4Desc = "(0 - " & Convert.ToString(TB_MinDistance.Text) & " " & L_DistUnits.Text & ")"
+            MaxSetpointRange = "(0 - " & TB_MinDistance.Text & " " & L_DistUnits.Text & ")"
 
-            Disp4Alarm = "(0 - " & Convert.ToString(TB_MinDistance.Text) & " " & L_DistUnits.Text & ")"
+            MinSetpointRange = "(0 - " & TB_MinDistance.Text & " " & L_DistUnits.Text & ")"
 
         End If
 
-        ' Disp4Alarm feeds the minimum label and Disp4Desc the maximum label. If no unit is
+        ' MinSetpointRange feeds the minimum label and MaxSetpointRange the maximum label. If no unit is
         ' selected and no function branch matches, both read "0".
-        L_MinmASetpointType.Text = Disp4Alarm
-        L_MaxmASetpointType.Text = Disp4Desc
+        L_MinmASetpointType.Text = MinSetpointRange
+        L_MaxmASetpointType.Text = MaxSetpointRange
 
 
     End Sub

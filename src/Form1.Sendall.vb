@@ -6,7 +6,6 @@ Partial Public Class Form1
     Private Sub Sendall()
         Dim count, cnt As Integer
 
-        Dim Stemp(3) As String
         Dim temp As Double
         L_SavetoSensor.Visible = False
         ' Only one panel's settings are written per call: rows 0, 1, 2, 8 and 13 when the basic
@@ -74,7 +73,7 @@ Partial Public Class Form1
             If temp > 3 Then temp = 3
             ' The range is 900 counts per foot, offset by 2700 so it never goes negative. For
             ' example, -3 ft gives 0, 0 ft gives 2700 and +3 ft gives 5400.
-            count = Val(temp * 900) + 2700
+            count = Val(temp * CPF) + 2700
             DataGridView1.Rows(18).Cells(3).Value = Convert.ToString(count)
 
             ' Near blanking 0.8-25 feet in increments
@@ -82,14 +81,14 @@ Partial Public Class Form1
             If temp < 0.8 Then temp = 0.8
             If temp > 25.0 Then temp = 25.0
             ' 900 counts per foot, so 0.8 ft gives 720 and 25 ft gives 22500.
-            count = Val(temp * 900)
+            count = Val(temp * CPF)
             DataGridView1.Rows(19).Cells(3).Value = Convert.ToString(count)
 
             ' Maximum distance 1-25 feet in increments
             temp = unittofeet(unit, Convert.ToDouble(TB_MaxDistance_View.Text))
             If temp < 1 Then temp = 1
             If temp > 25.0 Then temp = 25.0
-            count = Val(temp * 900)
+            count = Val(temp * CPF)
             DataGridView1.Rows(20).Cells(3).Value = Convert.ToString(count)
 
             ' Low distance simulation, feet in increments
@@ -100,7 +99,7 @@ Partial Public Class Form1
             If temp < Convert.ToDouble(TB_MinDistance.Text) Then temp = Convert.ToDouble(TB_MinDistance.Text)
             If temp > Convert.ToDouble(TB_MaxDistance.Text) Then temp = Convert.ToDouble(TB_MaxDistance.Text)
             temp = unittofeet(unit, temp)
-            count = Val(temp * 900)
+            count = Val(temp * CPF)
             DataGridView1.Rows(21).Cells(3).Value = Convert.ToString(count)
 
             ' High distance simulation, feet in increments
@@ -108,7 +107,7 @@ Partial Public Class Form1
             If temp < Convert.ToDouble(TB_MinDistance.Text) Then temp = Convert.ToDouble(TB_MinDistance.Text)
             If temp > Convert.ToDouble(TB_MaxDistance.Text) Then temp = Convert.ToDouble(TB_MaxDistance.Text)
             temp = unittofeet(unit, temp)
-            count = Val(temp * 900)
+            count = Val(temp * CPF)
             DataGridView1.Rows(22).Cells(3).Value = Convert.ToString(count)
 
             ' mA minimum allowed, 4-20 mA
@@ -153,7 +152,7 @@ Partial Public Class Form1
             If temp < 0 Then temp = 0
             If temp > 25 Then temp = 25
             ' 900 counts per foot, so 25 ft gives 22500.
-            count = Val(temp * 900)
+            count = Val(temp * CPF)
             DataGridView1.Rows(30).Cells(3).Value = Convert.ToString(count)
 
             ' mA low setpoint
@@ -210,8 +209,8 @@ Partial Public Class Form1
             If (CB_OutputFunction_View.SelectedIndex + 1) = 5 Then  'if custom characterization enabled
                 For cnt = 0 To 31
                     ' Strapping point level, feet in increments
-                    temp = unittofeet(unit, Convert.ToDouble((DGV_Strapping.Item(1, cnt).Value)))
-                    count = Val(temp * 900)
+                    temp = unittofeet(unit, Convert.ToDouble(DGV_Strapping.Item(1, cnt).Value))
+                    count = Val(temp * CPF)
                     ' The level is stored as an Integer count, and the paired value is copied from
                     ' the grid as is, without any range check.
                     DataGridView1.Rows(45 + cnt).Cells(3).Value = count

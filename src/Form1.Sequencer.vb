@@ -800,7 +800,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Form1_Load1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Automatic initialization for form starts here
         Try
 
@@ -830,7 +830,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub SendData_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SendData.Click
+    Private Sub SendData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SendData.Click
         ' Send always starts at 0 and overrides any sequence in progress.
         Timer1.Enabled = False
         ComandFlag = 1
@@ -839,7 +839,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub cmdFindDevice_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFindDevice.Click
+    Private Sub cmdFindDevice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFindDevice.Click
         FindTheHid()
     End Sub
 

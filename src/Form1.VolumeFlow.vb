@@ -1,6 +1,5 @@
 Imports System.Math
 Imports System.Convert
-Imports System.IO.Ports
 
 
 Partial Public Class Form1
@@ -8,9 +7,9 @@ Partial Public Class Form1
 
 
     Sub ShowVolume()
-        Dim DistD, DistTotal, DistVolumeT As String
+        Dim DistD, DistVolumeT As String
         Dim d0, d1 As Double
-        Dim DistucMP As String = "0"
+        Dim DistVText As String = "0"
 
 
         ' DistRaw keeps the raw count for the failsafe tests; DistM is the same reading converted
@@ -18,7 +17,6 @@ Partial Public Class Form1
         DistRaw = (DataGridView2.Rows(2).Cells(3).Value)
         DistM = CountToUnit(unit, DataGridView2.Rows(2).Cells(3).Value)          'get level in meters from count
         DistD = (DecimalPlace(unit, DistM))                                      'format level in client units
-        DistTotal = (CountToUnit(unit, CInt(Convert.ToDouble(TopDistance))))
 
         Dim DistVolumeD As Double
         ' Span taken from the view boxes; every mode evaluates its "full" total from it.
@@ -29,8 +27,6 @@ Partial Public Class Form1
 
         ' Cleared on every call so the loss-of-echo labels hide again once the condition ends.
         FailSafeHold = 0
-        If (DataGridView2.Rows(7).Cells(3).Value) = "True" Then
-        End If
         If CB_OutputFunction.SelectedIndex = 0 Then
             DistVolumeT = DistD
             ' In distance mode, a raw count at or above the DataGridView1 row 20 value raises the
@@ -47,29 +43,29 @@ Partial Public Class Form1
         ' Under 1 is forced to "0" because the "####" format gives an empty string for values that
         ' round to zero.
         If (DistV < 1.0) Then
-            DistucMP = "0"
+            DistVText = "0"
         Else
 
             ' No decimal places, so 123.6 shows as "124".
-            DistucMP = Format(DistV, "####")                                  'rounds and converts to a string
+            DistVText = Format(DistV, "####")                                  'rounds and converts to a string
         End If
 
         If CB_OutputFunction.SelectedIndex > 1 AndAlso CB_OutputFunction.SelectedIndex < 5 Then
             If CB_OutputFunction.SelectedIndex = 2 Or CB_OutputFunction.SelectedIndex = 4 Then
-                If (CB_VolumeUnits.SelectedIndex = 0) Then TB_DistanceV.Text = "Volume = " + DistucMP + " ft³ "
+                If (CB_VolumeUnits.SelectedIndex = 0) Then TB_DistanceV.Text = "Volume = " + DistVText + " ft³ "
                 If (CB_VolumeUnits.SelectedIndex = 1) Then
-                    DistucMP = Format(DistV, "###0.000") 'convert from ft³ to MILL ft³
-                    TB_DistanceV.Text = "Volume = " + DistucMP + " M.ft³ "
+                    DistVText = Format(DistV, "###0.000") 'convert from ft³ to MILL ft³
+                    TB_DistanceV.Text = "Volume = " + DistVText + " M.ft³ "
                 End If
-                If (CB_VolumeUnits.SelectedIndex = 2) Then TB_DistanceV.Text = "Volume = " + DistucMP + " Gallons "
-                If (CB_VolumeUnits.SelectedIndex = 3) Then TB_DistanceV.Text = "Volume = " + DistucMP + " M³ "
-                If (CB_VolumeUnits.SelectedIndex = 4) Then TB_DistanceV.Text = "Volume = " + DistucMP + " L "
+                If (CB_VolumeUnits.SelectedIndex = 2) Then TB_DistanceV.Text = "Volume = " + DistVText + " Gallons "
+                If (CB_VolumeUnits.SelectedIndex = 3) Then TB_DistanceV.Text = "Volume = " + DistVText + " M³ "
+                If (CB_VolumeUnits.SelectedIndex = 4) Then TB_DistanceV.Text = "Volume = " + DistVText + " L "
             Else
-                If (CB_VolumeUnits.SelectedIndex = 0) Then TB_DistanceV.Text = "Flow = " + DistucMP + " ft³ " + flowString
-                If (CB_VolumeUnits.SelectedIndex = 1) Then TB_DistanceV.Text = "Flow = " + DistucMP + " M.Gallons " + flowString
-                If (CB_VolumeUnits.SelectedIndex = 2) Then TB_DistanceV.Text = "Flow = " + DistucMP + " Gallons " + flowString
-                If (CB_VolumeUnits.SelectedIndex = 3) Then TB_DistanceV.Text = "Flow = " + DistucMP + " M³ " + flowString
-                If (CB_VolumeUnits.SelectedIndex = 4) Then TB_DistanceV.Text = "Flow = " + DistucMP + " L " + flowString
+                If (CB_VolumeUnits.SelectedIndex = 0) Then TB_DistanceV.Text = "Flow = " + DistVText + " ft³ " + flowString
+                If (CB_VolumeUnits.SelectedIndex = 1) Then TB_DistanceV.Text = "Flow = " + DistVText + " M.Gallons " + flowString
+                If (CB_VolumeUnits.SelectedIndex = 2) Then TB_DistanceV.Text = "Flow = " + DistVText + " Gallons " + flowString
+                If (CB_VolumeUnits.SelectedIndex = 3) Then TB_DistanceV.Text = "Flow = " + DistVText + " M³ " + flowString
+                If (CB_VolumeUnits.SelectedIndex = 4) Then TB_DistanceV.Text = "Flow = " + DistVText + " L " + flowString
             End If
         Else
             TB_DistanceV.Text = "Volume = NA"
@@ -94,10 +90,10 @@ Partial Public Class Form1
         If (CB_Units.SelectedIndex = 2) Then TB_DistanceT.Text = "Distance = " + DistVolumeT + " Meters"
         If (CB_Units.SelectedIndex = 3) Then TB_DistanceT.Text = "Distance = " + DistVolumeT + " mm"
         If CB_OutputFunction.SelectedIndex = 1 Then
-            If (CB_Units.SelectedIndex = 0) Then TB_VolumeTotal.Text = "Full Level = " + Format(Convert.ToDouble(TB_MaxDistance.Text) - Convert.ToDouble(TB_MinDistance.Text), "##.00") + " " + Convert.ToString(L_DistUnits.Text)
-            If (CB_Units.SelectedIndex = 1) Then TB_VolumeTotal.Text = "Full Level = " + Format(Convert.ToDouble(TB_MaxDistance.Text) - Convert.ToDouble(TB_MinDistance.Text), "#.0") + " " + Convert.ToString(L_DistUnits.Text)
+            If (CB_Units.SelectedIndex = 0) Then TB_VolumeTotal.Text = "Full Level = " + Format(Convert.ToDouble(TB_MaxDistance.Text) - Convert.ToDouble(TB_MinDistance.Text), "##.00") + " " + L_DistUnits.Text
+            If (CB_Units.SelectedIndex = 1) Then TB_VolumeTotal.Text = "Full Level = " + Format(Convert.ToDouble(TB_MaxDistance.Text) - Convert.ToDouble(TB_MinDistance.Text), "#.0") + " " + L_DistUnits.Text
             If (CB_Units.SelectedIndex = 2) Then TB_VolumeTotal.Text = "Full Level = " + Format(Convert.ToDouble(TB_MaxDistance.Text) - Convert.ToDouble(TB_MinDistance.Text), "##.000") + " Meters"
-            If (CB_Units.SelectedIndex = 3) Then TB_VolumeTotal.Text = "Full Level = " + Format(Convert.ToDouble(TB_MaxDistance.Text) - Convert.ToDouble(TB_MinDistance.Text), "##") + " " + Convert.ToString(L_DistUnits.Text)
+            If (CB_Units.SelectedIndex = 3) Then TB_VolumeTotal.Text = "Full Level = " + Format(Convert.ToDouble(TB_MaxDistance.Text) - Convert.ToDouble(TB_MinDistance.Text), "##") + " " + L_DistUnits.Text
             LB_VolumeBar.Text = DecimalPlace(unit, DistM)
             ' Full scale for the level bar is the span between the max and min distance boxes.
             VT = Convert.ToDouble(TB_MaxDistance.Text) - Convert.ToDouble(TB_MinDistance.Text)
@@ -134,10 +130,10 @@ Partial Public Class Form1
 
         End If
         If CB_OutputFunction.SelectedIndex = 5 Then ' level
-            If CB_Units.SelectedIndex = 0 Then TB_VolumeTotal.Text = "Full Level = " + Convert.ToString(TB_MaxDistance.Text) + " " + Convert.ToString(L_DistUnits.Text)
-            If CB_Units.SelectedIndex = 1 Then TB_VolumeTotal.Text = "Full Level = " + Convert.ToString(TB_MaxDistance.Text) + " " + Convert.ToString(L_DistUnits.Text)
-            If CB_Units.SelectedIndex = 2 Then TB_VolumeTotal.Text = "Full Level = " + Convert.ToString(TB_MaxDistance.Text) + " " + Convert.ToString(L_DistUnits.Text)
-            If CB_Units.SelectedIndex = 3 Then TB_VolumeTotal.Text = "Full Level = " + Convert.ToString(TB_MaxDistance.Text) + " " + Convert.ToString(L_DistUnits.Text)
+            If CB_Units.SelectedIndex = 0 Then TB_VolumeTotal.Text = "Full Level = " + TB_MaxDistance.Text + " " + L_DistUnits.Text
+            If CB_Units.SelectedIndex = 1 Then TB_VolumeTotal.Text = "Full Level = " + TB_MaxDistance.Text + " " + L_DistUnits.Text
+            If CB_Units.SelectedIndex = 2 Then TB_VolumeTotal.Text = "Full Level = " + TB_MaxDistance.Text + " " + L_DistUnits.Text
+            If CB_Units.SelectedIndex = 3 Then TB_VolumeTotal.Text = "Full Level = " + TB_MaxDistance.Text + " " + L_DistUnits.Text
             LB_VolumeBar.Text = DecimalPlace(unit, DistM)
             ' Level mode uses TB_MaxDistance alone as full scale, not max minus min.
             VT = (Convert.ToDouble(TB_MaxDistance.Text))
@@ -246,14 +242,14 @@ Partial Public Class Form1
                 VolFlow = SCTWCB(DistM, d0, d1, d2)
             End If
             If CB_VolumeTankType.SelectedIndex = 2 Then                           'rectangular transition tank
-                VolFlow = Srt(DistM, d0, d1, d2, d3, d4)
+                VolFlow = SRT(DistM, d0, d1, d2, d3, d4)
             End If
             If CB_VolumeTankType.SelectedIndex = 3 Then                           'horizontal cylindrical tank
-                ' hct takes d1 before d0, unlike the other shapes.
-                VolFlow = hct(DistM, d1, d0, d2)
+                ' HCT takes d1 before d0, unlike the other shapes.
+                VolFlow = HCT(DistM, d1, d0, d2)
             End If
             If CB_VolumeTankType.SelectedIndex = 4 Then                           'spherical
-                VolFlow = st(DistM, d0)
+                VolFlow = ST(DistM, d0)
             End If
 
         End If
@@ -357,50 +353,50 @@ Partial Public Class Form1
         End If
 
         locTime = VolumeT
-        TextBox17.Text = Convert.ToString(KC_Display(locTime))
+        TextBox17.Text = KC_Display(locTime)
 
         locTime = VolumeT * 60
-        TextBox22.Text = Convert.ToString(KC_Display(locTime))
+        TextBox22.Text = KC_Display(locTime)
         locTime = VolumeT * 3600
-        TextBox27.Text = Convert.ToString(KC_Display(locTime))
+        TextBox27.Text = KC_Display(locTime)
         locTime = VolumeT * 86400
-        TextBox32.Text = Convert.ToString(KC_Display(locTime))
+        TextBox32.Text = KC_Display(locTime)
         ' Million gallons is ft³ × 7.48052 / 1,000,000.
         locTime = (VolumeT * 7.48052) / 1000000
-        TextBox16.Text = Convert.ToString(KC_Display(locTime))
+        TextBox16.Text = KC_Display(locTime)
         locTime = (VolumeT * 7.48052 * 60 / 1000000)
-        TextBox21.Text = Convert.ToString(KC_Display(locTime))
+        TextBox21.Text = KC_Display(locTime)
         locTime = (VolumeT * 7.48052 * 3600 / 1000000)
-        TextBox26.Text = Convert.ToString(KC_Display(locTime))
+        TextBox26.Text = KC_Display(locTime)
         locTime = (VolumeT * 7.48052 * 86400 / 1000000)
-        TextBox31.Text = Convert.ToString(KC_Display(locTime))
+        TextBox31.Text = KC_Display(locTime)
 
         locTime = (VolumeT * 7.48052)
-        TextBox15.Text = Convert.ToString(KC_Display(locTime))
+        TextBox15.Text = KC_Display(locTime)
         locTime = (VolumeT * 60 * 7.48052)
-        TextBox20.Text = Convert.ToString(KC_Display(locTime))
+        TextBox20.Text = KC_Display(locTime)
         locTime = (VolumeT * 3600 * 7.48052)
-        TextBox25.Text = Convert.ToString(KC_Display(locTime))
+        TextBox25.Text = KC_Display(locTime)
         locTime = (VolumeT * 86400 * 7.48052)
-        TextBox30.Text = Convert.ToString(KC_Display(locTime))
+        TextBox30.Text = KC_Display(locTime)
 
         locTime = (VolumeT * 0.02832)
-        TextBox14.Text = Convert.ToString(KC_Display(locTime))
+        TextBox14.Text = KC_Display(locTime)
         locTime = (VolumeT * 60 * 0.02832)
-        TextBox19.Text = Convert.ToString(KC_Display(locTime))
+        TextBox19.Text = KC_Display(locTime)
         locTime = (VolumeT * 3600 * 0.02832)
-        TextBox24.Text = Convert.ToString(KC_Display(locTime))
+        TextBox24.Text = KC_Display(locTime)
         locTime = (VolumeT * 86400 * 0.02832)
-        TextBox29.Text = Convert.ToString(KC_Display(locTime))
+        TextBox29.Text = KC_Display(locTime)
 
         locTime = (VolumeT * 28.316)
-        TextBox13.Text = Convert.ToString(KC_Display(locTime))
+        TextBox13.Text = KC_Display(locTime)
         locTime = (VolumeT * 60 * 28.316)
-        TextBox18.Text = Convert.ToString(KC_Display(locTime))
+        TextBox18.Text = KC_Display(locTime)
         locTime = (VolumeT * 3600 * 28.316)
-        TextBox23.Text = Convert.ToString(KC_Display(locTime))
+        TextBox23.Text = KC_Display(locTime)
         locTime = (VolumeT * 86400 * 28.316)
-        TextBox28.Text = Convert.ToString(KC_Display(locTime))
+        TextBox28.Text = KC_Display(locTime)
 
     End Sub
 
@@ -457,7 +453,7 @@ Partial Public Class Form1
         If CB_FlowRate.SelectedIndex = 3 Then FTT = Tempfd * 86400
         Return FTT
     End Function
-    Private Sub Exit_Renamed_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles B_Exit_Renamed.Click
+    Private Sub Exit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles B_Exit.Click
         System.Windows.Forms.Application.Exit()
     End Sub
 

@@ -542,9 +542,6 @@ Partial Public Class Form1
         'Black Line for Interior and Exterior 
         Dim myPen As New Pen(Color.Black)
 
-        'White Line Interior (filling in)
-        Dim WPen As Pen = New Pen(Color.AntiqueWhite)
-
 
         'Scale Max distance = 7
         Const Dmax As Integer = 7
@@ -611,7 +608,6 @@ Partial Public Class Form1
         sigN.Dispose()
         sigF.Dispose()
         myPen.Dispose()
-        WPen.Dispose()
 
     End Sub
 
@@ -656,7 +652,6 @@ Partial Public Class Form1
         Dim mADist As Double
         Dim savemA As Double
         Dim MaxDistance As Double = 0.0
-        MaxDistance = 0.0
         Dim MinDistance As Double
         Dim MaxmA As Double
         Dim MinmA As Double
@@ -849,7 +844,7 @@ Partial Public Class Form1
             End If
         End If
 
-        TB_420.Text = Convert.ToString("4-20mA = ") + mAText
+        TB_420.Text = "4-20mA = " + mAText
 
     End Sub
 

@@ -291,32 +291,32 @@ Module Module1
         Dim tmp As Byte
 
         Dim result As Decimal
-        Dim aa As ULong
+        Dim rawValue As ULong
         Dim strr As String
         Try
 
             ' Temperature arrives offset by 100, so 123 shows as 23. Raw values of 99 or less show
             ' as 0.
-            aa = StoreBuff(3)
-            If (aa > 99) Then
-                aa -= 100
+            rawValue = StoreBuff(3)
+            If (rawValue > 99) Then
+                rawValue -= 100
             Else
-                aa = 0
+                rawValue = 0
             End If
-            strr = Convert.ToString(aa)
+            strr = Convert.ToString(rawValue)
             Form1.AccessForm("valueD", strr, 0)
-            aa = StoreBuff(4)
+            rawValue = StoreBuff(4)
 
-            strr = Convert.ToString(aa)
+            strr = Convert.ToString(rawValue)
             Form1.AccessForm("valueD", strr, 1)
             ' Distance counts are a big-endian word at bytes 5-6. TopDistance keeps raw counts,
             ' and CalculateMA divides by 900 itself.
-            aa = StoreBuff(5) * 256 + StoreBuff(6)
-            TopDistance = Convert.ToSingle(aa)
-            strr = Convert.ToString(aa)
+            rawValue = StoreBuff(5) * 256 + StoreBuff(6)
+            TopDistance = Convert.ToSingle(rawValue)
+            strr = Convert.ToString(rawValue)
             Form1.AccessForm("valueD", strr, 2)
-            f1 = aa
-            f1 = f1 / 900
+            f1 = rawValue
+            f1 = f1 / CPF
             Distance1 = f1
             ' Truncates to two decimals rather than rounding: 1000 counts / 900 = 1.111 ft shows
             ' as 1.11.
@@ -467,11 +467,10 @@ Module Module1
     ''' covers bytes 1 to mNum inclusive, so the array needs at least mNum + 1 elements.
     ''' </summary>
     Function CRC16A(ByVal MB_aray() As Byte, ByVal mNum As Integer) As Long
-        Dim CRC, Number As Long
+        Dim Number As Long
         Dim Temp, Temp2 As UInteger
         Dim i As Integer
         ' Number = 1 Skip ID info in the first byte 
-        CRC = 0
         Temp2 = &HFFFF
         i = 0
 
@@ -508,7 +507,7 @@ Module Module1
         Try
         Dim Var As Integer = 0
         Dim val1 As Integer
-        Dim Pressword As Long
+        Dim DoubleWord As Long
         Do Until Var > 44
             If Var < 36 Then
                 If Var = 17 Or Var = 21 Or Var = 23 Or Var = 24 Then
@@ -527,24 +526,24 @@ Module Module1
             Else
                 If Var = 36 Then
                     ' Joins a high word and a low word: 1 and 2 give 65538.
-                    Pressword = SensorP(Var) * 65536L + SensorP(Var + 1)
-                    AccessFormStr(36) = Convert.ToString(Pressword)
+                    DoubleWord = SensorP(Var) * 65536L + SensorP(Var + 1)
+                    AccessFormStr(36) = Convert.ToString(DoubleWord)
                 End If
                 If Var = 38 Then
-                    Pressword = SensorP(Var) * 65536L + SensorP(Var + 1)
-                    AccessFormStr(37) = Convert.ToString(Pressword)
+                    DoubleWord = SensorP(Var) * 65536L + SensorP(Var + 1)
+                    AccessFormStr(37) = Convert.ToString(DoubleWord)
                 End If
                 If Var = 40 Then
-                    Pressword = SensorP(Var) * 65536L + SensorP(Var + 1)
-                    AccessFormStr(38) = Convert.ToString(Pressword)
+                    DoubleWord = SensorP(Var) * 65536L + SensorP(Var + 1)
+                    AccessFormStr(38) = Convert.ToString(DoubleWord)
                 End If
                 If Var = 42 Then
-                    Pressword = SensorP(Var) * 65536L + SensorP(Var + 1)
-                    AccessFormStr(39) = Convert.ToString(Pressword)
+                    DoubleWord = SensorP(Var) * 65536L + SensorP(Var + 1)
+                    AccessFormStr(39) = Convert.ToString(DoubleWord)
                 End If
                 If Var = 44 Then
-                    Pressword = SensorP(Var) * 65536L + SensorP(Var + 1)
-                    AccessFormStr(40) = Convert.ToString(Pressword)
+                    DoubleWord = SensorP(Var) * 65536L + SensorP(Var + 1)
+                    AccessFormStr(40) = Convert.ToString(DoubleWord)
                 End If
                
             End If
@@ -563,7 +562,7 @@ Module Module1
     Sub Convert_AccessForm_ToSensorP()
         Try
         Dim Var As Integer = 0
-        Dim Pressword As UInteger
+        Dim DoubleWord As UInteger
         Dim RealNum As Integer
 
         Do Until Var > 40
@@ -584,38 +583,38 @@ Module Module1
                     If Var = 36 Then
                         ' Splits one 32-bit entry into two words: 65538 gives SensorP(36) = 1 and
                         ' SensorP(37) = 2.
-                        Pressword = Convert.ToUInt32(AccessFormStr(Var))
-                        RealNum = Pressword \ 65536
+                        DoubleWord = Convert.ToUInt32(AccessFormStr(Var))
+                        RealNum = DoubleWord \ 65536
                         SensorP(36) = RealNum
-                        RealNum = Pressword And &HFFFF
+                        RealNum = DoubleWord And &HFFFF
                         SensorP(37) = RealNum
                     End If
                     If Var = 37 Then
-                        Pressword = Convert.ToUInt32(AccessFormStr(Var))
-                        RealNum = Pressword \ 65536
+                        DoubleWord = Convert.ToUInt32(AccessFormStr(Var))
+                        RealNum = DoubleWord \ 65536
                         SensorP(38) = RealNum
-                        RealNum = Pressword And &HFFFF
+                        RealNum = DoubleWord And &HFFFF
                         SensorP(39) = RealNum
                     End If
                     If Var = 38 Then
-                        Pressword = Convert.ToUInt32(AccessFormStr(Var))
-                        RealNum = Pressword \ 65536
+                        DoubleWord = Convert.ToUInt32(AccessFormStr(Var))
+                        RealNum = DoubleWord \ 65536
                         SensorP(40) = RealNum
-                        RealNum = Pressword And &HFFFF
+                        RealNum = DoubleWord And &HFFFF
                         SensorP(41) = RealNum
                     End If
                     If Var = 39 Then
-                        Pressword = Convert.ToUInt32(AccessFormStr(Var))
-                        RealNum = Pressword \ 65536
+                        DoubleWord = Convert.ToUInt32(AccessFormStr(Var))
+                        RealNum = DoubleWord \ 65536
                         SensorP(42) = RealNum
-                        RealNum = Pressword And &HFFFF
+                        RealNum = DoubleWord And &HFFFF
                         SensorP(43) = RealNum
                     End If
                     If Var = 40 Then
-                        Pressword = Convert.ToUInt32(AccessFormStr(Var))
-                        RealNum = Pressword \ 65536
+                        DoubleWord = Convert.ToUInt32(AccessFormStr(Var))
+                        RealNum = DoubleWord \ 65536
                         SensorP(44) = RealNum
-                        RealNum = Pressword And &HFFFF
+                        RealNum = DoubleWord And &HFFFF
                         SensorP(45) = RealNum
                     End If
                 End If
@@ -656,7 +655,7 @@ Module Module1
             Dim str As String
             MA4Set = SensorF(0)
             MA20Set = SensorF(1)
-            ValueDist = TopDistance / 900
+            ValueDist = TopDistance / CPF
             If (MA20Set > MA4Set) Then
                 ' Clamped to the span, so the output stays within 4-20. Example: 4 mA at 2 ft, 20
                 ' mA at 10 ft, 6 ft gives 0.5, so 12 mA.

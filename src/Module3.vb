@@ -1,5 +1,5 @@
 Imports System.Math
-Imports System.Strings
+Imports Microsoft.VisualBasic.Strings
 Imports System.Drawing.Imaging
 Imports System.Drawing.Drawing2D
 
@@ -104,12 +104,10 @@ Module Module3
 
     Public Function counttounit(ByVal unit As Integer, ByVal value As Integer) As Double
 
-        Dim x As Double : Dim s As String = ""
+        Dim x As Double
         ' Example: 1800 counts is 2 ft, which is 24 inches for unit 2 or 0.6096 m for unit 3.
         ' Units 1 and anything outside 2–4 stay in feet.
         x = value / CPF
-        If unit = 1 Then
-        End If
         If unit = 2 Then x = x * 12
         If unit = 3 Then x = x * 0.3048
         If unit = 4 Then x = x * 304.8
@@ -175,8 +173,6 @@ Module Module3
         If KC < 100 And KC >= 10 Then DPV = Format(KC, "##.000")
         If KC < 10 And KC >= 1 Then DPV = Format(KC, "##.000")
         If KC < 1 Then DPV = Format(KC, "0.000")
-        ' KC is passed ByVal, so the parsed value never reaches the caller.
-        KC = Double.Parse(DPV)
         Return DPV
 
     End Function
