@@ -12,8 +12,8 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub MainPanelUpdate()
 
-        Dim G_Parm As Integer
-        Dim g_parm2 As Integer
+        Dim i As Integer
+        Dim j As Integer
 
         LabelsUpdate() 'update labels
         ' Unit and rate combos start disabled; only the volume and flow branches and the View
@@ -120,21 +120,21 @@ Partial Public Class Form1
         CB_Reset.SelectedIndex = 0
 
         'initialize arrays
-        For G_Parm = 1 To 20
+        For i = 1 To 20
             ' Slots 1-20 start as "NA", but the next loop blanks 1-10 again. After both loops,
             ' 1-10 are "" and 11-20 are "NA" until a branch below fills 15-19.
-            parmdata(G_Parm) = "NA"
+            parmdata(i) = "NA"
         Next
         ' Each call clears the distance flags and gives every parameter a 0 to max-distance range
         ' before the branches below narrow them.
-        For g_parm2 = 1 To 10
-            typeDataParm(g_parm2) = 0
-            MaxMin(g_parm2, 0) = 0.0
-            MaxMin(g_parm2, 1) = Convert.ToDouble(TB_MaxDistance.Text)
+        For j = 1 To 10
+            typeDataParm(j) = 0
+            MaxMin(j, 0) = 0.0
+            MaxMin(j, 1) = Convert.ToDouble(TB_MaxDistance.Text)
             ' This is the default max setup distance. Each units block below replaces it, so 100
             ' survives only when CB_Units has no index 0-3 selected.
             MaxMin(0, 2) = 100.0
-            parmdata(g_parm2) = ""
+            parmdata(j) = ""
         Next
 
         'set Units throughout program
@@ -402,37 +402,37 @@ Partial Public Class Form1
             ' Items.Clear resets SelectedIndex to -1, so the old choice is saved first and
             ' restored after the refill. 21 rows (0-20) are added each time, so any index from a
             ' previous fill still fits, and a saved -1 leaves nothing selected.
-            G_Parm = CB_Parshall.SelectedIndex
+            i = CB_Parshall.SelectedIndex
             CB_Parshall.Items.Clear()
-            g_parm2 = 0
-            Do While g_parm2 <= 20
+            j = 0
+            Do While j <= 20
                 ' Feet and inches (index 0, 1) list the Parshall size from column 0 in ft; meters
                 ' and millimeters (index 2, 3) use column 4 in M.
                 If CB_Units.SelectedIndex < 2 Then
-                    CB_Parshall.Items.Add(Parshall(g_parm2, 0) & " ft")
+                    CB_Parshall.Items.Add(Parshall(j, 0) & " ft")
                 End If
                 If CB_Units.SelectedIndex > 1 Then
-                    CB_Parshall.Items.Add(Parshall(g_parm2, 4) & " M")
+                    CB_Parshall.Items.Add(Parshall(j, 4) & " M")
                 End If
-                g_parm2 = g_parm2 + 1
+                j = j + 1
             Loop
-            CB_Parshall.SelectedIndex = G_Parm
+            CB_Parshall.SelectedIndex = i
 
             ' Same save-and-restore as the Parshall list, with 16 rows (0-15). Length and width
             ' come from columns 0 and 1 in ft or columns 6 and 7 in M.
-            G_Parm = CB_CutThroat.SelectedIndex
+            i = CB_CutThroat.SelectedIndex
             CB_CutThroat.Items.Clear()
-            g_parm2 = 0
-            Do While g_parm2 <= 15
+            j = 0
+            Do While j <= 15
                 If CB_Units.SelectedIndex < 2 Then
-                    CB_CutThroat.Items.Add(CutThroat(g_parm2, 0) & " ft (L)  " & CutThroat(g_parm2, 1) & " ft (W)")
+                    CB_CutThroat.Items.Add(CutThroat(j, 0) & " ft (L)  " & CutThroat(j, 1) & " ft (W)")
                 End If
                 If CB_Units.SelectedIndex > 1 Then
-                    CB_CutThroat.Items.Add(CutThroat(g_parm2, 6) & " M (L)  " & CutThroat(g_parm2, 7) & " M (W)")
+                    CB_CutThroat.Items.Add(CutThroat(j, 6) & " M (L)  " & CutThroat(j, 7) & " M (W)")
                 End If
-                g_parm2 = g_parm2 + 1
+                j = j + 1
             Loop
-            CB_CutThroat.SelectedIndex = G_Parm
+            CB_CutThroat.SelectedIndex = i
 
             ' Items.Item with a SelectedIndex of -1 would throw, so the three summary labels are
             ' filled only when every combo has a selection. CB_VolumeUnits still holds its

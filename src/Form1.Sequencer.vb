@@ -7,10 +7,6 @@ Imports System.Text.ASCIIEncoding
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-#Region "Variables"
-
-#End Region
-
 #Region "User-Defined Methods and Events"
 
     Private Sub GetInputReportBufferSize()

@@ -534,10 +534,10 @@ Partial Public Class Form1
         Dim myPoints(4) As Point
 
         'Interior 
-        Dim sigN As New SolidBrush(Color.Blue)
+        Dim signalBrush As New SolidBrush(Color.Blue)
 
         'Fill Background
-        Dim sigF As New SolidBrush(Color.AntiqueWhite)
+        Dim backgroundBrush As New SolidBrush(Color.AntiqueWhite)
 
         'Black Line for Interior and Exterior 
         Dim myPen As New Pen(Color.Black)
@@ -565,7 +565,7 @@ Partial Public Class Form1
         myPoints(4) = pt5
 
         ' Draw Back Ground
-        mGraphic.FillPolygon(sigF, myPoints)
+        mGraphic.FillPolygon(backgroundBrush, myPoints)
         mGraphic.DrawPolygon(myPen, myPoints)
 
 
@@ -597,16 +597,16 @@ Partial Public Class Form1
         myPoints(3) = pt4
         myPoints(4) = pt5
 
-        mGraphic.FillPolygon(sigN, myPoints)
+        mGraphic.FillPolygon(signalBrush, myPoints)
 
         'Force Image into P_Main
-        Dim g3 = P_Main.CreateGraphics
+        Dim panelGraphics = P_Main.CreateGraphics
         ' Pushes the bitmap to the panel at once. P_Main_Paint draws the same bitmap again
         ' whenever the panel repaints.
-        g3.DrawImage(mBitmap, 0, 0)
-        g3.Dispose()
-        sigN.Dispose()
-        sigF.Dispose()
+        panelGraphics.DrawImage(mBitmap, 0, 0)
+        panelGraphics.Dispose()
+        signalBrush.Dispose()
+        backgroundBrush.Dispose()
         myPen.Dispose()
 
     End Sub
@@ -617,16 +617,16 @@ Partial Public Class Form1
         'Local Declaration
 
 
-        Dim sigF As New SolidBrush(Color.AntiqueWhite)
+        Dim backgroundBrush As New SolidBrush(Color.AntiqueWhite)
         ' Paints over a 150 by 100 block at (450,550). This covers the whole wedge area drawn by
         ' DrawSigS.
-        mGraphic.FillRectangle(sigF, 450, 550, 150, 100)
+        mGraphic.FillRectangle(backgroundBrush, 450, 550, 150, 100)
 
         'Force Image into P_Main
-        Dim g3 = P_Main.CreateGraphics
-        g3.DrawImage(mBitmap, 0, 0)
-        g3.Dispose()
-        sigF.Dispose()
+        Dim panelGraphics = P_Main.CreateGraphics
+        panelGraphics.DrawImage(mBitmap, 0, 0)
+        panelGraphics.Dispose()
+        backgroundBrush.Dispose()
 
     End Sub
 #End Region
